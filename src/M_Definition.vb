@@ -9,6 +9,15 @@ Module M_Definition
     '年間プログラムデータ数
     Public Const YearMax As Short = 500
 
+    '回路のプログラムの種類
+    Public Enum enumMode
+        None = 0
+        Hozi = 1    '報時
+        Chime = 2   'チャイム
+        Timer = 3   'タイマ
+        Repeat = 4  '繰返し
+    End Enum
+
     '月足表示時回路の定数定義
     Structure Circuit_Sel
         Dim Time As Short '回路の時刻
