@@ -328,6 +328,8 @@ Friend Class Form_EditTime
 				nudChime.Visible = False
 				Check_Chime.Visible = False
 				Label_ChimeNo.Visible = False
+				' Mono validates every input when a form closes, hidden ones too.
+				nudChime.CausesValidation = False
 
 				nudHour.Value = CStr(EditTimeONH)
 				nudMinute.Value = EditTimeONM.ToString("00")

@@ -258,7 +258,7 @@ Friend Class Form_EditTimeTimer
                                 .SpecialNO = 0
                                 .Repeat = nudRepeat.Value
                                 .YobiON = i
-                                .YobiOFF = IIf(EditYobiON >= YobiAll, i, Combo_YobiOFF.SelectedIndex)
+                                .YobiOFF = IIf(EditYobiON >= YobiAll, IIf(nudHourON.Value * 60 + nudMinuteON.Value > nudHourOFF.Value * 60 + nudMinuteOFF.Value, (i + 1) Mod 7, i), Combo_YobiOFF.SelectedIndex)
                             Else
                                 .SpecialNO = EditSpecialNO
                                 .Repeat = 0
@@ -310,7 +310,7 @@ Friend Class Form_EditTimeTimer
                             wRec.SpecialNO = 0
                             wRec.Repeat = nudRepeat.Value
                             wRec.YobiON = i
-                            wRec.YobiOFF = IIf(EditYobiON >= YobiAll, i, Combo_YobiOFF.SelectedIndex)
+                            wRec.YobiOFF = IIf(EditYobiON >= YobiAll, IIf(nudHourON.Value * 60 + nudMinuteON.Value > nudHourOFF.Value * 60 + nudMinuteOFF.Value, (i + 1) Mod 7, i), Combo_YobiOFF.SelectedIndex)
                         Else 'スペシャルモード
                             wRec.SpecialNO = EditSpecialNO
                             wRec.Repeat = 0
@@ -386,6 +386,8 @@ Friend Class Form_EditTimeTimer
                     Me._Label_Time_2.Visible = False
                     Me._Label_Time_3.Visible = False
                     Me.nudRepeat.Visible = False
+                    ' Mono validates every input when a form closes, hidden ones too.
+                    Me.nudRepeat.CausesValidation = False
                     ' Minimum is still 0 here, so EditRepeat 0 is accepted. A value outside 0..59
                     ' throws and is caught below.
                     nudRepeat.Value = EditRepeat

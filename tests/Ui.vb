@@ -56,7 +56,9 @@ Friend Class Ui
     End Sub
 
     Private Sub Tick(ByVal sender As Object, ByVal e As EventArgs)
-        For Each f In Application.OpenForms.Cast(Of Form).ToList
+        For Each f In Application.OpenForms.Cast(Of Form).Where(Function(w) Not w.InvokeRequired).ToList
+            ' After a failure the steps' dialogs are closed, so that the steps end.
+            If Failure IsNot Nothing AndAlso f.Modal Then f.Dispose()
             If f.Visible AndAlso f.Modal AndAlso Seen.Add(f) Then
                 Dim text = MessageText(f)
                 If text IsNot Nothing Then Messages.Add(text)
