@@ -76,7 +76,7 @@ Namespace Global.Microsoft.Reporting.WinForms
             Dim out As New Text.StringBuilder
             For Each item In Elements(LoadReport(), "Body").First.Elements.First(Function(e) e.Name.LocalName = "ReportItems").Elements
                 If item.Name.LocalName = "Textbox" Then
-                    out.AppendLine(Evaluate(item, Nothing))
+                    out.Append(Evaluate(item, Nothing)).Append(vbCrLf)
                 ElseIf item.Name.LocalName = "Tablix" Then
                     Dim dataSetName = Elements(item, "DataSetName").First.Value
                     Dim source = DataSources.FirstOrDefault(Function(d) d.Name = dataSetName)
@@ -110,7 +110,7 @@ Namespace Global.Microsoft.Reporting.WinForms
                     If Members(member).Any Then
                         span = RenderRows(Members(member), rows, index, scope, out)
                     Else
-                        out.AppendLine(String.Join(vbTab, Elements(rows(index), "Textbox").Select(Function(t) Evaluate(t, scope.FirstOrDefault))))
+                        out.Append(String.Join(vbTab, Elements(rows(index), "Textbox").Select(Function(t) Evaluate(t, scope.FirstOrDefault)))).Append(vbCrLf)
                     End If
                 Next
                 index += span
