@@ -61,7 +61,8 @@ DB_err:
 		' Index -1 (nothing chosen) and 0 (blank entry) both mean no program. The time is forced
 		' to 0 so that 0 is what gets saved.
 		If Combo_Function(Index).SelectedIndex = - 1 Or Combo_Function(Index).SelectedIndex = 0 Then
-			Text_Function(Index).Text = CStr(0)
+			' Value, not Text: Mono does not read a NumericUpDown's Text back into its Value.
+			Text_Function(Index).Value = 0
 			Label_Minus(Index).Visible = False
 			Text_Function(Index).Enabled = False
 		Else
@@ -226,7 +227,7 @@ DB_err:
             ' Setting SelectedIndex here raises SelectedIndexChanged, since the handlers were
             ' attached above. That event updates the tooltips and the enabled state.
             Combo_Function(w.CircuitNO - 1).SelectedIndex = w.Program
-            Text_Function(w.CircuitNO - 1).Text = CStr(w.PulseTime)
+            Text_Function(w.CircuitNO - 1).Value = w.PulseTime
         Next
 
         ' Runs after the stored times are loaded, because the change events fired while loading

@@ -27,6 +27,7 @@ Namespace Global.Microsoft.Reporting.WinForms
 
         Public Sub RefreshReport()
             Text = LocalReport.Render()
+            [Select](0, 0)
             RaiseEvent RenderingComplete(Me, New RenderingCompleteEventArgs)
         End Sub
 

@@ -68,6 +68,10 @@ Public Class MainMenuTests
                 Assert.True(main.Visible)
                 Assert.Equal(1, CircuitMode(1).Mode)
                 Assert.Equal(30, CircuitMode(1).Time)
+                main.Button_Initial.PerformClick()
+                Assert.Equal(30D, env.nudTextFunc0.Value)
+                env.Button_Close.PerformClick()
+                Assert.Equal(30, CircuitMode(1).Time)
 
                 main.Button_Week.PerformClick()
                 Assert.True(u.Forms.Form_Week.Visible)
