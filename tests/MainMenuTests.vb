@@ -20,6 +20,23 @@ Public Class MainMenuTests
         SortID("T_YearE")
     End Sub
 
+    ''' <summary>
+    ''' 書込 into file.
+    ''' </summary>
+    Private Shared Sub Save(ByVal u As Ui, ByVal file As String)
+        Save(u, file)
+    End Sub
+
+    ''' <summary>
+    ''' 読込 of file, over data in memory: Yes to discarding it.
+    ''' </summary>
+    Private Shared Sub Load(ByVal u As Ui, ByVal file As String)
+        u.Reply(MsgBoxResult.Yes)
+        u.ChooseFile(file)
+        u.Reply(MsgBoxResult.Ok)
+        u.Forms.Form_Main.Button_LoadFile.PerformClick()
+    End Sub
+
     Private Shared Function Snapshot() As String
         Dim describe = Function(o As Object) String.Join(",", o.GetType.GetProperties.Select(Function(p) p.Name & "=" & CStr(p.GetValue(o))))
         Return String.Join(vbLf, T_WeekTable.Select(describe).Concat(T_YearTable.Select(describe)).Concat(T_YearETable.Select(describe)).
@@ -105,9 +122,7 @@ Public Class MainMenuTests
             Sub(u)
                 u.Forms.Form_Main.Show()
                 SetData()
-                u.ChooseFile(file)
-                u.Reply(MsgBoxResult.Ok)
-                u.Forms.Form_Main.Button_SaveFile.PerformClick()
+                Save(u, file)
             End Sub)
         Assert.Equal({"プログラムファイルを作成しました。"}, seen.Messages)
         Dim lines = IO.File.ReadAllText(file).Split({vbCrLf}, StringSplitOptions.None)
@@ -126,18 +141,13 @@ Public Class MainMenuTests
                 Dim main = u.Forms.Form_Main
                 main.Show()
                 SetData()
-                u.ChooseFile(file)
-                u.Reply(MsgBoxResult.Ok)
-                main.Button_SaveFile.PerformClick()
+                Save(u, file)
                 saved = Snapshot()
 
                 ' 読込 with data set asks first; No keeps it.
                 u.Reply(MsgBoxResult.No)
                 main.Button_LoadFile.PerformClick()
-                u.Reply(MsgBoxResult.Yes)
-                u.ChooseFile(file)
-                u.Reply(MsgBoxResult.Ok)
-                main.Button_LoadFile.PerformClick()
+                Load(u, file)
                 Assert.Equal(saved, Snapshot())
                 Assert.StartsWith(" " & IO.File.GetLastWriteTime(file).ToString("yyyy/MM/dd"), main.Label_FileTimeStamp.Text)
                 Assert.True(main.optFileEdit_Edit.Checked)
@@ -165,18 +175,13 @@ Public Class MainMenuTests
                 Dim main = u.Forms.Form_Main
                 main.Show()
                 SetData()
-                u.ChooseFile(changed)
-                u.Reply(MsgBoxResult.Ok)
-                main.Button_SaveFile.PerformClick()
+                Save(u, changed)
                 IO.File.WriteAllText(changed, IO.File.ReadAllText(changed).Replace(" 83015", " 84015"))
                 IO.File.WriteAllText(malformed, "121  1   053 83015" & vbCrLf & "*00" & vbCrLf)
                 Dim before = Snapshot()
 
                 For Each file In {changed, malformed}
-                    u.Reply(MsgBoxResult.Yes)
-                    u.ChooseFile(file)
-                    u.Reply(MsgBoxResult.Ok)
-                    main.Button_LoadFile.PerformClick()
+                    Load(u, file)
                     Assert.Equal(before, Snapshot())
                 Next
             End Sub)
@@ -194,13 +199,8 @@ Public Class MainMenuTests
                 For i = 0 To 900
                     T_WeekTable.Add(Ui.Week(1, i Mod 7, (i \ 60) Mod 24, i Mod 60))
                 Next
-                u.ChooseFile(file)
-                u.Reply(MsgBoxResult.Ok)
-                main.Button_SaveFile.PerformClick()
-                u.Reply(MsgBoxResult.Yes)
-                u.ChooseFile(file)
-                u.Reply(MsgBoxResult.Ok)
-                main.Button_LoadFile.PerformClick()
+                Save(u, file)
+                Load(u, file)
                 Assert.Empty(T_WeekTable)
                 Assert.Equal("", main.Label_FileTimeStamp.Text)
             End Sub)
@@ -215,13 +215,8 @@ Public Class MainMenuTests
                 Dim main = u.Forms.Form_Main
                 main.Show()
                 SetData()
-                u.ChooseFile(file)
-                u.Reply(MsgBoxResult.Ok)
-                main.Button_SaveFile.PerformClick()
-                u.Reply(MsgBoxResult.Yes)
-                u.ChooseFile(file)
-                u.Reply(MsgBoxResult.Ok)
-                main.Button_LoadFile.PerformClick()
+                Save(u, file)
+                Load(u, file)
 
                 u.Reply(MsgBoxResult.Ok)
                 main.optFileEdit_New.Checked = True
