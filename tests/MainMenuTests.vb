@@ -24,7 +24,9 @@ Public Class MainMenuTests
     ''' 書込 into file.
     ''' </summary>
     Private Shared Sub Save(ByVal u As Ui, ByVal file As String)
-        Save(u, file)
+        u.ChooseFile(file)
+        u.Reply(MsgBoxResult.Ok)
+        u.Forms.Form_Main.Button_SaveFile.PerformClick()
     End Sub
 
     ''' <summary>
