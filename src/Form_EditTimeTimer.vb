@@ -154,6 +154,9 @@ Friend Class Form_EditTimeTimer
                     EndYobi = YobiSat
             End Select
 
+            ' For all weekdays or the week, an ON time later than the OFF time ends on the next day.
+            Dim OffNextDay As Boolean = nudHourON.Value * 60 + nudMinuteON.Value > nudHourOFF.Value * 60 + nudMinuteOFF.Value
+
             ' With nothing to reuse, one record is created for each day in StYobi..EndYobi.
             If wkListWeekTable.Count = 0 Then 'レコード追加の場合
 
@@ -258,7 +261,7 @@ Friend Class Form_EditTimeTimer
                                 .SpecialNO = 0
                                 .Repeat = nudRepeat.Value
                                 .YobiON = i
-                                .YobiOFF = IIf(EditYobiON >= YobiAll, IIf(nudHourON.Value * 60 + nudMinuteON.Value > nudHourOFF.Value * 60 + nudMinuteOFF.Value, (i + 1) Mod 7, i), Combo_YobiOFF.SelectedIndex)
+                                .YobiOFF = IIf(EditYobiON >= YobiAll, IIf(OffNextDay, (i + 1) Mod 7, i), Combo_YobiOFF.SelectedIndex)
                             Else
                                 .SpecialNO = EditSpecialNO
                                 .Repeat = 0
@@ -310,7 +313,7 @@ Friend Class Form_EditTimeTimer
                             wRec.SpecialNO = 0
                             wRec.Repeat = nudRepeat.Value
                             wRec.YobiON = i
-                            wRec.YobiOFF = IIf(EditYobiON >= YobiAll, IIf(nudHourON.Value * 60 + nudMinuteON.Value > nudHourOFF.Value * 60 + nudMinuteOFF.Value, (i + 1) Mod 7, i), Combo_YobiOFF.SelectedIndex)
+                            wRec.YobiOFF = IIf(EditYobiON >= YobiAll, IIf(OffNextDay, (i + 1) Mod 7, i), Combo_YobiOFF.SelectedIndex)
                         Else 'スペシャルモード
                             wRec.SpecialNO = EditSpecialNO
                             wRec.Repeat = 0
