@@ -46,6 +46,10 @@ Friend Class Form_DeleteYear
             End If
 		Else
 			'年指定の場合
+			If Me.Combo_Year.SelectedIndex = -1 Then
+				MsgBox("削除する年が選択されていません。", MsgBoxStyle.Exclamation, "年間プログラムの削除")
+				Exit Sub
+			End If
 			Dim str As String
             str = "回路" & EditCircuitNO & " "
 			' Only numbered years get the "20" prefix, so "24年" is shown as "2024年", while "毎年" is

@@ -156,10 +156,9 @@ Friend Class Form_EditTime
 				For X = StartYobiON To EndYobiON
 					'テーブル内の最大数か判断する
 					'最大数なら警告を出し、KMプログラムフォームを更新する。
-					If WeekMaxRecord(EndYobiON - StartYobiON + 1) Then
-						' The limit is checked before every add with the size of the whole range.
-						' Records added earlier in this loop stay in the table, so the list is
-						' sorted and the parent form refreshed before closing.
+					If WeekMaxRecord(EndYobiON - X + 1) Then
+						' The limit is checked before every add with the days still to add, so it
+						' refuses at the first day or not at all.
 						MsgBox("設定可能数" + CStr(900) + "を超えてしまうため作成できません。", MsgBoxStyle.Critical, "入力エラー")
 						SortID("T_Week")
 						If EditWeekSpecial = 1 Then
@@ -222,7 +221,7 @@ Friend Class Form_EditTime
 
 						'テーブル内が最大数か判断する
 						'最大数なら警告を出し、KMプログラムフォームを更新する。
-						If WeekMaxRecord(EndYobiON - StartYobiON + 1) Then
+						If WeekMaxRecord(EndYobiON - X + 1) Then
 							MsgBox("設定可能数" + CStr(900) + "を超えてしまうため作成できません。", MsgBoxStyle.Critical, "入力エラー")
 							SortID("T_Week")
 							If EditWeekSpecial = 1 Then

@@ -163,9 +163,9 @@ Friend Class Form_EditTimeTimer
                 For i As Short = StYobi To EndYobi
 
                     '最大数チェック
-                    If WeekMaxRecord(EndYobi - StYobi + 1) = True Then
-                        ' WeekMaxRecord is asked on every pass with the full range count, e.g. 7
-                        ' for all days. Records added on earlier passes stay in T_WeekTable.
+                    If WeekMaxRecord(EndYobi - i + 1) = True Then
+                        ' WeekMaxRecord is asked on every pass with the days still to add, e.g. 7
+                        ' for all days on the first, so it refuses on the first pass or not at all.
                         MsgBox("設定可能数" & 900 & "を超えてしまうため作成できません。", MsgBoxStyle.Critical, "入力エラー")
                         '空白行があれば、IDを再採番
                         SortID("T_Week")
@@ -279,7 +279,7 @@ Friend Class Form_EditTimeTimer
 
                     Else
                         '最大数チェック
-                        If WeekMaxRecord(EndYobi - StYobi + 1) = True Then
+                        If WeekMaxRecord(EndYobi - i + 1) = True Then
                             MsgBox("設定可能数" & 900 & "を超えてしまうため作成できません。", MsgBoxStyle.Critical, "入力エラー")
                             '空白行があれば、IDを再採番
                             SortID("T_Week")

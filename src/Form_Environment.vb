@@ -14,7 +14,8 @@ Partial Friend Class Form_Environment
     Private Sub Button_Close_Click(eventSender As Object, eventArgs As EventArgs) Handles Button_Close.Click
         Form_Main.Show()
         Me.Hide()
-        ' Close raises FormClosing, which may cancel and which performs the save.
+        ' Close raises FormClosing, which may cancel, showing this form again, and which performs
+        ' the save.
         Me.Close()
 
     End Sub
@@ -257,11 +258,14 @@ DB_err:
 
         Dim ip As Short
         ' Checks circuits in order and stops at the first one whose type changed while programs
-        ' exist. The close is then cancelled and nothing is saved.
+        ' exist. The close is then cancelled, this form is shown again in place of the main form,
+        ' and nothing is saved.
         For ip = 0 To 7
             If CircuitMode(ip + 1).Mode <> 0 Then
                 If Combo_Function(ip).SelectedIndex <> CircuitMode(ip + 1).Mode Then
                     If Check_CircuitProgram(CShort(ip + 1)) Then
+                        Form_Main.Hide()
+                        Me.Show()
                         MsgBox("設定済みのプログラムがあるため、回路のプログラムの種類は変更できません。", MsgBoxStyle.Exclamation, "初期設定")
 
                         Combo_Function(ip).Focus()

@@ -318,6 +318,7 @@ PROC_ERR:
         Dim Point2 As Short
         Dim Point3 As Short
         Dim intCheck As Boolean
+        Dim blnCheckSum As Boolean
 
         FileOpen(1, OpenFileName, OpenMode.Input)
 
@@ -331,14 +332,15 @@ PROC_ERR:
                 ' A "*" line carries the two checksum characters for every non-"*" line before it,
                 ' CR and LF included. It is compared against the running value and then skipped,
                 ' so it never enters the checksum itself. Save_File writes exactly one, as the
-                ' last line. A file with no data lines must carry the checksum of the initial
-                ' "00000000".
+                ' last line, and a file without one is refused. A file with no data lines must
+                ' carry the checksum of the initial "00000000".
                 If Mid(Str1, 2, 1) & Mid(Str1, 3, 1) <> Rbinary4(Microsoft.VisualBasic.Left(Str2, 4)) & Rbinary4(Microsoft.VisualBasic.Right(Str2, 4)) Then
                     Me.Cursor = Cursors.Default
                     MsgBox("データが不正です。読み込みできません。", MsgBoxStyle.Critical, "ファイルを開く")
                     FileClose(1)
                     GoTo EXIT_PROC
                 End If
+                blnCheckSum = True
                 Continue Do
             End If
 
@@ -370,6 +372,11 @@ PROC_ERR:
 
         Loop
         FileClose(1)
+        If Not blnCheckSum Then
+            Me.Cursor = Cursors.Default
+            MsgBox("データが不正です。読み込みできません。", MsgBoxStyle.Critical, "ファイルを開く")
+            GoTo EXIT_PROC
+        End If
 
         intCheck = False
         ' The tables are cleared only after the whole file has passed the checksum and
@@ -518,6 +525,7 @@ EXIT_PROC:
 PROC_ERR:
         MsgBox(Err.Description, MsgBoxStyle.OkOnly, "Error")
         FileClose(1)
+        Me.Cursor = Cursors.Default
         Resume EXIT_PROC
     End Sub
     '-------------------------------------------------------------------------------
@@ -871,6 +879,8 @@ EXIT_PROC:
         Exit Sub
 PROC_ERR:
         MsgBox(Err.Description, MsgBoxStyle.OkOnly, "Error")
+        FileClose(fd)
+        Me.Cursor = Cursors.Default
         Resume EXIT_PROC
 
     End Sub
@@ -975,6 +985,7 @@ PROC_ERR:
 
                 If dlgOpen.FileName <> "" Then      'ファイルが指定された場合
                     Call Load_File(dlgOpen.FileName)
+                    OptionEditFlg = True
                 Else
                     OptionEditFlg = False
                     MsgBox("ファイルが選択されていません。", MsgBoxStyle.Exclamation, "ファイルを開く")
@@ -991,7 +1002,6 @@ PROC_ERR:
                 optFileEdit_New.Checked = True
                 optFileEdit_New.Focus()
             End If
-            OptionEditFlg = True
 
         End If
 

@@ -87,23 +87,23 @@ Module M_GetValue
             Exit Function
         End If
         '2.入力ＣＳＶの回路Noチェック（回路No：1～3）受益者コード：1=3（「1」＝「3」のとき回路は01のみ）
-        If Mid(InputFile, 1, 1) = " " Then Exit Function
-        ' Each check rejects a blank first, then digits 0 and 4–9, so the first character must be
-        ' 1–3.
+        If Not IsNumeric(Mid(InputFile, 1, 1)) Then Exit Function
+        ' Each check rejects a blank or any other non-digit first, then digits 0 and 4–9, so the
+        ' first character must be 1–3.
         Select Case CShort(Mid(InputFile, 1, 1))
             Case 0, 4 To 9
                 Exit Function
         End Select
 
         '3.入力ＣＳＶの回路Noチェック（回路No：1～4）パターン：1=3（「1」<>「3」のとき回路は01～04のみ）
-        If Mid(InputFile, 2, 1) = " " Then Exit Function
+        If Not IsNumeric(Mid(InputFile, 2, 1)) Then Exit Function
         Select Case CShort(Mid(InputFile, 2, 1))
             Case 0, 5 To 9
                 Exit Function
         End Select
 
         '4.入力ＣＳＶの負荷OnOffNoチェック （1～8）
-        If Mid(InputFile, 3, 1) = " " Then Exit Function
+        If Not IsNumeric(Mid(InputFile, 3, 1)) Then Exit Function
         Select Case CShort(Mid(InputFile, 3, 1))
             Case 0, 9
                 Exit Function
@@ -112,7 +112,7 @@ Module M_GetValue
         '5.入力ＣＳＶのスタート時間がスタートタイプ＜＞３のとき「分」は00～59の入力（１の位が「０」の場合）
         '  常に T/O許可の分の秒もチェックする・・・デバッグ項目に対応
         If CDbl(Mid(InputFile, 1, 1)) <> 3 Then
-            If Mid(InputFile, 10, 2) = "  " Then
+            If Not IsNumeric(Mid(InputFile, 10, 2)) Then
                 Exit Function
             ElseIf CShort(Mid(InputFile, 2, 1)) = 3 Then
                 If CShort(Mid(InputFile, 10, 2)) > 59 Then Exit Function

@@ -113,6 +113,14 @@ Public Class MainMenuTests
                 env.Button_Close.PerformClick()
                 Assert.Equal(1, CircuitMode(1).Mode)
                 Assert.Equal(1, T_SettingTable.First.Program)
+                ' The screen stays in front, so the type can be set back and the settings kept.
+                Assert.True(env.Visible)
+                Assert.False(u.Forms.Form_Main.Visible)
+                env.Combo_Function_0.SelectedIndex = 1
+                env.nudTextFunc0.Value = 40
+                env.Button_Close.PerformClick()
+                Assert.True(u.Forms.Form_Main.Visible)
+                Assert.Equal(40, CircuitMode(1).Time)
             End Sub)
         Assert.Equal({"設定済みのプログラムがあるため、回路のプログラムの種類は変更できません。"}, seen.Messages)
     End Sub
@@ -158,6 +166,10 @@ Public Class MainMenuTests
         Ui.Run(
             Sub(u)
                 u.Forms.Form_Main.Show()
+                ' 編集 with the file dialog cancelled goes back to 新規, and 編集 asks again.
+                u.Dialog(Of Form)(Sub(d) d.Close())
+                u.Forms.Form_Main.optFileEdit_Edit.Checked = True
+                Assert.True(u.Forms.Form_Main.optFileEdit_New.Checked)
                 u.ChooseFile(file)
                 u.Reply(MsgBoxResult.Ok)
                 u.Forms.Form_Main.optFileEdit_Edit.Checked = True
@@ -240,6 +252,8 @@ Public Class MainMenuTests
     <InlineData("120  1   053 83015            ", False)>
     <InlineData("121  1     3 83015            ", False)>
     <InlineData("121  1   003 83015            ", False)>
+    <InlineData("1A1  1   053 83015            ", False)>
+    <InlineData("121  1   0A3 83015            ", False)>
     <InlineData("131  1   00   8 0 22 0 00     ", True)>
     <InlineData("131  1   60   8 0 22 0 00     ", False)>
     <InlineData("321                     261224", True)>

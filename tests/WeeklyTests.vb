@@ -246,6 +246,17 @@ Public Class WeeklyTests
                 T_WeekTable.AddRange({Ui.Week(1, YobiMon, 7, 1), Ui.Week(1, YobiMon, 7, 2)})
                 week.Button_Copy.PerformClick()
                 Assert.Empty(T_WeekTable.Where(Function(w) w.YobiON = YobiTue))
+
+                ' Room for exactly the days needed: 平日 new, then 毎日 over the 5 weekdays.
+                T_WeekTable.RemoveAll(Function(w) w.CircuitNO = 2 AndAlso w.TimeONH = 0 AndAlso w.TimeONM <= 5)
+                week.Combo_Yobi.SelectedIndex = YobiAll
+                NewTime(u, week, 8, 0)
+                Assert.Equal({1, 2, 3, 4, 5}, Days(1, 8, 0))
+                T_WeekTable.RemoveAll(Function(w) w.CircuitNO = 2 AndAlso w.TimeONH = 0 AndAlso w.TimeONM <= 7)
+                week.Combo_Yobi.SelectedIndex = YobiAllWeek
+                NewTime(u, week, 8, 0)
+                Assert.Equal({0, 1, 2, 3, 4, 5, 6}, Days(1, 8, 0))
+                Assert.Equal("0", week.Label_ProgramCount.Text)
             End Sub)
         Assert.Equal({"設定可能数900を超えてしまうため作成できません。", "設定可能数900を超えてしまうため作成できません。"}, seen.Messages)
     End Sub
