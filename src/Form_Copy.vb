@@ -35,7 +35,7 @@ Friend Class Form_Copy
                                                       .TimeONH = w.TimeONH, .TimeONM = w.TimeONM, .TimeONS = w.TimeONS}).ToList
 
             If WeekMaxRecord(copies.Count) Then
-                MsgBox("設定可能数" + CStr(900) + "を超えてしまうため作成できません。", MsgBoxStyle.Critical, "入力エラー")
+                MsgBox("設定可能数" + CStr(WeekMax) + "を超えてしまうため作成できません。", MsgBoxStyle.Critical, "入力エラー")
             Else
                 T_WeekTable.AddRange(copies)
                 SortID("T_Week")

@@ -159,7 +159,7 @@ Friend Class Form_EditTime
 					If WeekMaxRecord(EndYobiON - X + 1) Then
 						' The limit is checked before every add with the days still to add, so it
 						' refuses at the first day or not at all.
-						MsgBox("設定可能数" + CStr(900) + "を超えてしまうため作成できません。", MsgBoxStyle.Critical, "入力エラー")
+						MsgBox("設定可能数" + CStr(WeekMax) + "を超えてしまうため作成できません。", MsgBoxStyle.Critical, "入力エラー")
 						SortID("T_Week")
 						If EditWeekSpecial = 1 Then
 							RefreshFormWeekData(EditCircuitNO, EditYobiON)
@@ -222,7 +222,7 @@ Friend Class Form_EditTime
 						'テーブル内が最大数か判断する
 						'最大数なら警告を出し、KMプログラムフォームを更新する。
 						If WeekMaxRecord(EndYobiON - X + 1) Then
-							MsgBox("設定可能数" + CStr(900) + "を超えてしまうため作成できません。", MsgBoxStyle.Critical, "入力エラー")
+							MsgBox("設定可能数" + CStr(WeekMax) + "を超えてしまうため作成できません。", MsgBoxStyle.Critical, "入力エラー")
 							SortID("T_Week")
 							If EditWeekSpecial = 1 Then
 								RefreshFormWeekData(EditCircuitNO, EditYobiON)

@@ -166,7 +166,7 @@ Friend Class Form_EditTimeTimer
                     If WeekMaxRecord(EndYobi - i + 1) = True Then
                         ' WeekMaxRecord is asked on every pass with the days still to add, e.g. 7
                         ' for all days on the first, so it refuses on the first pass or not at all.
-                        MsgBox("設定可能数" & 900 & "を超えてしまうため作成できません。", MsgBoxStyle.Critical, "入力エラー")
+                        MsgBox("設定可能数" & WeekMax & "を超えてしまうため作成できません。", MsgBoxStyle.Critical, "入力エラー")
                         '空白行があれば、IDを再採番
                         SortID("T_Week")
                         '開始終了時刻から、曜日指定を設定しなおし
@@ -280,7 +280,7 @@ Friend Class Form_EditTimeTimer
                     Else
                         '最大数チェック
                         If WeekMaxRecord(EndYobi - i + 1) = True Then
-                            MsgBox("設定可能数" & 900 & "を超えてしまうため作成できません。", MsgBoxStyle.Critical, "入力エラー")
+                            MsgBox("設定可能数" & WeekMax & "を超えてしまうため作成できません。", MsgBoxStyle.Critical, "入力エラー")
                             '空白行があれば、IDを再採番
                             SortID("T_Week")
                             '開始終了時刻から、曜日指定を設定しなおし

@@ -125,7 +125,7 @@ Next_L:
                                         ' list is still sorted and refreshed before closing, so
                                         ' the count on Form_Year matches.
                                         Me.Cursor = Cursors.Default
-                                        MsgBox("年間プログラムの設定可能数を" & 500 & "超えてしまうため作成できません。", MsgBoxStyle.Critical, "年間プログラム設定")
+                                        MsgBox("年間プログラムの設定可能数を" & YearMax & "超えてしまうため作成できません。", MsgBoxStyle.Critical, "年間プログラム設定")
                                         'Form_Yearの一覧を更新（件数表示の更新）
                                         Call SortID("T_Year")
                                         Call RefreshFormYearData(EditCircuitNO)
@@ -149,7 +149,7 @@ Next_L:
                                     '注意メッセージ
                                     If YearMaxRecord(1) Then
                                         Me.Cursor = Cursors.Default
-                                        MsgBox("年間プログラムの設定可能数" & 500 & "を超えてしまうため作成できません。", MsgBoxStyle.Critical, "年間プログラム設定")
+                                        MsgBox("年間プログラムの設定可能数" & YearMax & "を超えてしまうため作成できません。", MsgBoxStyle.Critical, "年間プログラム設定")
                                         'Form_Yearの一覧を更新（件数表示の更新）
                                         Call SortID("T_Year")
                                         Call RefreshFormYearData(EditCircuitNO)

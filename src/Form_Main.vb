@@ -493,7 +493,7 @@ PROC_ERR:
             ' The check runs after each line, so the 901st shared record or the 501st dated entry
             ' triggers it. Everything read so far is then cleared, per-circuit settings included,
             ' and the file stamp is left empty.
-            If Point1 > 900 Or Point2 > 500 Then
+            If Point1 > WeekMax Or Point2 > YearMax Then
                 MsgBox("設定可能プログラム数を超えたため、読み込みできませんでした。" & vbCrLf & _
                         "本体のバージョンが新しいため、本ソフトウェアのバージョンアップが必要です。" & vbCrLf & _
                         "最新プログラムは弊社ホームページより入手できます。", MsgBoxStyle.Information, "お知らせ")

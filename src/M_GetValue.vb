@@ -64,11 +64,11 @@ Module M_GetValue
 
     Public Function WeekMaxRecord(ByVal AddCount As Integer) As Boolean
         ' Returns True when adding would pass 900, e.g. 899 existing plus 2 added.
-        WeekMaxRecord = (From w In T_WeekTable Select w).Count + AddCount > 900
+        WeekMaxRecord = (From w In T_WeekTable Select w).Count + AddCount > WeekMax
     End Function
 
     Public Function YearMaxRecord(ByVal AddCount As Integer) As Boolean
-        YearMaxRecord = (From w In T_YearTable Select w).Count + AddCount > 500
+        YearMaxRecord = (From w In T_YearTable Select w).Count + AddCount > YearMax
     End Function
 
 

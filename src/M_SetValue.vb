@@ -1507,7 +1507,7 @@ ERROR_EXIT:
     Public Sub Set_RemainderWeekData(ByRef lbl As Label)
         ' 900 minus every record in T_WeekTable, across all circuits and special days; for
         ' example, 12 records show 888. The figure goes negative if more than 900 are held.
-        lbl.Text = 900 - T_WeekTable.Count
+        lbl.Text = WeekMax - T_WeekTable.Count
     End Sub
 
     '******************************************************************************
@@ -1519,7 +1519,7 @@ ERROR_EXIT:
     '******************************************************************************
     Public Sub Set_RemainderYearData(ByRef lbl As Label)
         ' Only T_YearTable counts toward the 500; T_YearETable entries do not change this figure.
-        lbl.Text = 500 - T_YearTable.Count
+        lbl.Text = YearMax - T_YearTable.Count
     End Sub
 
 End Module
