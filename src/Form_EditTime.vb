@@ -44,13 +44,13 @@ Friend Class Form_EditTime
 				If EditFlg = False Then
 					'新規なら、新規作成カウント数だけ繰り返す
 					Select Case CircuitMode(EditCircuitNO).Mode
-						Case 1
+						Case enumMode.Hozi
 							'ディストリビュータなら既存データなし
 							SearchResult = (From w As WeekRecord In T_WeekTable _
 									Where w.CircuitNO = EditCircuitNO And w.SpecialNO = EditSpecialNO And w.TimeONH = nudHour.Value _
 									And w.TimeONM = nudMinute.Value And w.YobiON <> 0 And w.YobiON <> 6 _
 									Order By w.TimeONH, w.TimeONM, w.YobiON Select w).ToList
-						Case 2
+						Case enumMode.Chime
 							'チャイムなら既存データなし
 							SearchResult = (From w As WeekRecord In T_WeekTable _
 								Where w.CircuitNO = EditCircuitNO And w.SpecialNO = EditSpecialNO And w.ChimeNO = nudChime.Value _
@@ -60,13 +60,13 @@ Friend Class Form_EditTime
 				Else
 					'既存なら、既存データを変更する
 					Select Case CircuitMode(EditCircuitNO).Mode
-						Case 1
+						Case enumMode.Hozi
 							'ディストリビュータなら既存データカウント数だけ繰り返す
 							SearchResult = (From w As WeekRecord In T_WeekTable _
 									Where w.CircuitNO = EditCircuitNO And w.SpecialNO = EditSpecialNO And w.TimeONH = EditTimeONH _
 									And w.TimeONM = EditTimeONM And w.YobiON <> 0 And w.YobiON <> 6 _
 									Order By w.TimeONH, w.TimeONM, w.YobiON Select w).ToList
-						Case 2
+						Case enumMode.Chime
 							'チャイムなら既存データカウント数だけ繰り返す
 							SearchResult = (From w As WeekRecord In T_WeekTable _
 									Where w.CircuitNO = EditCircuitNO And w.SpecialNO = EditSpecialNO And w.ChimeNO = EditChimeNO _
@@ -79,13 +79,13 @@ Friend Class Form_EditTime
 				If EditFlg = False Then
 					'新規なら、新規作成カウント数だけ繰り返す
 					Select Case CircuitMode(EditCircuitNO).Mode
-						Case 1
+						Case enumMode.Hozi
 							'ディストリビュータなら既存データなし
 							SearchResult = (From w As WeekRecord In T_WeekTable _
 							   Where w.CircuitNO = EditCircuitNO And w.SpecialNO = EditSpecialNO And w.TimeONH = nudHour.Value _
 							   And w.TimeONM = nudMinute.Value _
 							   Order By w.TimeONH, w.TimeONM, w.YobiON Select w).ToList
-						Case 2
+						Case enumMode.Chime
 							'チャイムなら既存データなし
 							SearchResult = (From w As WeekRecord In T_WeekTable _
 								Where w.CircuitNO = EditCircuitNO And w.SpecialNO = EditSpecialNO And w.ChimeNO = nudChime.Value _
@@ -95,13 +95,13 @@ Friend Class Form_EditTime
 				Else
 					'既存なら、既存データを変更する
 					Select Case CircuitMode(EditCircuitNO).Mode
-						Case 1
+						Case enumMode.Hozi
 							'ディストリビュータなら既存データカウント数だけ繰り返す
 							SearchResult = (From w As WeekRecord In T_WeekTable _
 								Where w.CircuitNO = EditCircuitNO And w.SpecialNO = EditSpecialNO And w.TimeONH = EditTimeONH _
 								And w.TimeONM = EditTimeONM _
 								Order By w.TimeONH, w.TimeONM, w.YobiON Select w).ToList
-						Case 2
+						Case enumMode.Chime
 							'チャイムなら既存データカウント数だけ繰り返す
 							SearchResult = (From w As WeekRecord In T_WeekTable _
 								Where w.CircuitNO = EditCircuitNO And w.SpecialNO = EditSpecialNO And w.ChimeNO = EditChimeNO _
@@ -114,14 +114,14 @@ Friend Class Form_EditTime
 				If EditID = 0 Then
 					'新規なら、新規作成カウント数だけ繰り返す
 					Select Case CircuitMode(EditCircuitNO).Mode
-						Case 1
+						Case enumMode.Hozi
 							'ディストリビュータなら既存データなし
 							SearchResult = (From w As WeekRecord In T_WeekTable _
 									Where w.CircuitNO = EditCircuitNO And w.SpecialNO = EditSpecialNO _
 									And w.TimeONH = nudHour.Value And w.TimeONM = nudMinute.Value And w.TimeONS = nudSecond.Value _
 									And w.TimeOFFH = EditTimeOFFH And w.YobiON = EditYobiON _
 									Order By w.TimeONH, w.TimeONM, w.TimeONS, w.YobiON Select w).ToList
-						Case 2
+						Case enumMode.Chime
 							'チャイムなら既存データなし
 							SearchResult = (From w As WeekRecord In T_WeekTable _
 									Where w.CircuitNO = EditCircuitNO And w.SpecialNO = EditSpecialNO And w.ChimeNO = nudChime.Value _
@@ -193,7 +193,7 @@ Friend Class Form_EditTime
 					WeekData.TimeONM = CInt(nudMinute.Value) 'タイマー点灯
 					WeekData.TimeONS = CInt(nudSecond.Value) 'タイマー点灯
 					' Mode 1 circuits always store chime number 0.
-					WeekData.ChimeNO = CInt(IIf(CircuitMode(EditCircuitNO).Mode = 1, 0, nudChime.Value)) 'キー
+					WeekData.ChimeNO = CInt(IIf(CircuitMode(EditCircuitNO).Mode = enumMode.Hozi, 0, nudChime.Value)) 'キー
 					'T_Weekに追加する。
 					T_WeekTable.Add(WeekData)
 				Next X
@@ -214,7 +214,7 @@ Friend Class Form_EditTime
 						SearchResult(Y).TimeONH = CInt(nudHour.Value) 'タイマー点灯
 						SearchResult(Y).TimeONM = CInt(nudMinute.Value) 'タイマー点灯
 						SearchResult(Y).TimeONS = CInt(nudSecond.Value) 'タイマー点灯
-						SearchResult(Y).ChimeNO = CInt(IIf(CircuitMode(EditCircuitNO).Mode = 1, 0, nudChime.Value)) 'キー
+						SearchResult(Y).ChimeNO = CInt(IIf(CircuitMode(EditCircuitNO).Mode = enumMode.Hozi, 0, nudChime.Value)) 'キー
 						Y = Y + 1
 					Else
 						'既存データより大きい分は追加していく
@@ -253,7 +253,7 @@ Friend Class Form_EditTime
 						WeekData.TimeONH = CInt(nudHour.Value) 'タイマー点灯
 						WeekData.TimeONM = CInt(nudMinute.Value) 'タイマー点灯
 						WeekData.TimeONS = CInt(nudSecond.Value) 'タイマー点灯
-						WeekData.ChimeNO = CInt(IIf(CircuitMode(EditCircuitNO).Mode = 1, 0, nudChime.Value)) 'キー
+						WeekData.ChimeNO = CInt(IIf(CircuitMode(EditCircuitNO).Mode = enumMode.Hozi, 0, nudChime.Value)) 'キー
 						'T_Weekに追加する。
 						T_WeekTable.Add(WeekData)
 					End If
@@ -318,7 +318,7 @@ Friend Class Form_EditTime
 		' Mode 1 works in hours and minutes only, so the seconds and chime controls are hidden and
 		' the stored seconds come from the hidden box's value.
 		Select Case CircuitMode(EditCircuitNO).Mode
-			Case 1
+			Case enumMode.Hozi
 				nudSecond.Visible = False
 				Label_Second.Visible = False
 				nudChime.Visible = False
@@ -333,7 +333,7 @@ Friend Class Form_EditTime
 				nudHour.Value = CStr(EditTimeONH)
 				nudMinute.Value = EditTimeONM.ToString("00")
 
-			Case 2
+			Case enumMode.Chime
 				nudHour.Value = CStr(EditTimeONH)
 				nudMinute.Value = EditTimeONM.ToString("00")
 				nudSecond.Value = EditTimeONS.ToString("00")

@@ -382,7 +382,7 @@ Friend Class Form_EditTimeTimer
             Select Case CircuitMode(EditCircuitNO).Mode
                 ' Mode 3 hides the repeat input and shrinks the form to fit. EditRepeat is still
                 ' loaded so the update queries can compare against it.
-                Case 3 'ウィークモード
+                Case enumMode.Timer 'ウィークモード
                     Me.Height = 250
                     Me.Button_Cancel.Top = 168
                     Me.Button_OK.Top = 168
@@ -413,7 +413,7 @@ Friend Class Form_EditTimeTimer
                         Me.Label_YobiOFFTitle.Visible = False
                     End If
 
-                Case 4 'スペシャルモード
+                Case enumMode.Repeat 'スペシャルモード
                     Me.Height = 274
                     Me.Button_Cancel.Top = 192
                     Me.Button_OK.Top = 192

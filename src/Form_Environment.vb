@@ -156,7 +156,7 @@ DB_err:
         End If
         Dim index As Short = CShort(Combo_Function.IndexOf(CType(eventSender, ComboBox)))
         ' 回路のプログラムがSignal以外の場合
-        If CircuitMode(index + 1).Mode <> 0 Then
+        If CircuitMode(index + 1).Mode <> enumMode.None Then
             ' A selection that returns to the saved type clears the error state. This lets the
             ' user leave the combo and lets Validating run normally again.
             If Combo_Function(index).SelectedIndex = CircuitMode(index + 1).Mode Then
@@ -261,7 +261,7 @@ DB_err:
         ' exist. The close is then cancelled, this form is shown again in place of the main form,
         ' and nothing is saved.
         For ip = 0 To 7
-            If CircuitMode(ip + 1).Mode <> 0 Then
+            If CircuitMode(ip + 1).Mode <> enumMode.None Then
                 If Combo_Function(ip).SelectedIndex <> CircuitMode(ip + 1).Mode Then
                     If Check_CircuitProgram(CShort(ip + 1)) Then
                         Form_Main.Hide()

@@ -616,7 +616,7 @@ PROC_ERR:
             If T_WeekTable.Item(i).SpecialNO = 0 Then
                 ' The yobi OFF signal, the OFF time and the OFF seconds are written only for modes
                 ' 3 and 4. Other modes write blanks, which Load_File reads back as 0.
-                If CircuitMode(T_WeekTable.Item(i).CircuitNO).Mode = 3 Or CircuitMode(T_WeekTable.Item(i).CircuitNO).Mode = 4 Then
+                If CircuitMode(T_WeekTable.Item(i).CircuitNO).Mode = enumMode.Timer Or CircuitMode(T_WeekTable.Item(i).CircuitNO).Mode = enumMode.Repeat Then
                     ReadData = ReadData & T_WeekTable.Item(i).YobiOFF
                     Str2 = CalcXor(CBinary(T_WeekTable.Item(i).YobiOFF), Str2)
                 Else
@@ -629,7 +629,7 @@ PROC_ERR:
             End If
 
             'ﾊﾟﾙｽ幅回数
-            If CircuitMode(T_WeekTable.Item(i).CircuitNO).Mode = 4 Then
+            If CircuitMode(T_WeekTable.Item(i).CircuitNO).Mode = enumMode.Repeat Then
                 ReadData = ReadData & Format(T_WeekTable.Item(i).Repeat, "00")
                 Str2 = CalcXor(CBinary(Microsoft.VisualBasic.Left(Format(T_WeekTable.Item(i).Repeat, "00"), 1)), Str2)
                 Str2 = CalcXor(CBinary(Microsoft.VisualBasic.Right(Format(T_WeekTable.Item(i).Repeat, "00"), 1)), Str2)
@@ -667,7 +667,7 @@ PROC_ERR:
             Str2 = CalcXor(CBinary(Microsoft.VisualBasic.Right(Format(T_WeekTable.Item(i).TimeONS, "00"), 1)), Str2)
 
             '時刻OFF
-            If CircuitMode(T_WeekTable.Item(i).CircuitNO).Mode = 3 Or CircuitMode(T_WeekTable.Item(i).CircuitNO).Mode = 4 Then
+            If CircuitMode(T_WeekTable.Item(i).CircuitNO).Mode = enumMode.Timer Or CircuitMode(T_WeekTable.Item(i).CircuitNO).Mode = enumMode.Repeat Then
                 ReadData = ReadData & String.Format("{0,2}", T_WeekTable.Item(i).TimeOFFH)
                 Str2 = CalcXor(CBinary(Microsoft.VisualBasic.Left(String.Format("{0,2}", T_WeekTable.Item(i).TimeOFFH), 1)), Str2)
                 Str2 = CalcXor(CBinary(Microsoft.VisualBasic.Right(String.Format("{0,2}", T_WeekTable.Item(i).TimeOFFH), 1)), Str2)
@@ -677,7 +677,7 @@ PROC_ERR:
                 Str2 = CalcXor(CBinary(" "), Str2)
             End If
 
-            If CircuitMode(T_WeekTable.Item(i).CircuitNO).Mode = 3 Or CircuitMode(T_WeekTable.Item(i).CircuitNO).Mode = 4 Then
+            If CircuitMode(T_WeekTable.Item(i).CircuitNO).Mode = enumMode.Timer Or CircuitMode(T_WeekTable.Item(i).CircuitNO).Mode = enumMode.Repeat Then
                 ReadData = ReadData & Format(T_WeekTable.Item(i).TimeOFFM, "00")
                 Str2 = CalcXor(CBinary(Microsoft.VisualBasic.Left(Format(T_WeekTable.Item(i).TimeOFFM, "00"), 1)), Str2)
                 Str2 = CalcXor(CBinary(Microsoft.VisualBasic.Right(Format(T_WeekTable.Item(i).TimeOFFM, "00"), 1)), Str2)
@@ -687,7 +687,7 @@ PROC_ERR:
                 Str2 = CalcXor(CBinary(" "), Str2)
             End If
 
-            If CircuitMode(T_WeekTable.Item(i).CircuitNO).Mode = 3 Or CircuitMode(T_WeekTable.Item(i).CircuitNO).Mode = 4 Then
+            If CircuitMode(T_WeekTable.Item(i).CircuitNO).Mode = enumMode.Timer Or CircuitMode(T_WeekTable.Item(i).CircuitNO).Mode = enumMode.Repeat Then
                 ReadData = ReadData & "00"
                 Str2 = CalcXor(CBinary("0"), Str2)
                 Str2 = CalcXor(CBinary("0"), Str2)  '040117

@@ -145,27 +145,27 @@ ErrorHandler:
 		' Mode 0 means no program, so every print button goes off. A repeat program (4) can print
 		' only its weekly program. Any other value leaves the buttons as they were.
 		Select Case CircuitMode(CInt(Combo_Circuit.Text)).Mode
-			Case 0
+			Case enumMode.None
 				Label_Mode.Text = ""
 				Button_Week.Enabled = False
 				Button_Year.Enabled = False
 				Button_Special.Enabled = False
-			Case 1
+			Case enumMode.Hozi
 				Label_Mode.Text = "報時"
 				Button_Week.Enabled = True
 				Button_Year.Enabled = True
 				Button_Special.Enabled = True
-			Case 2
+			Case enumMode.Chime
 				Label_Mode.Text = "チャイム"
 				Button_Week.Enabled = True
 				Button_Year.Enabled = True
 				Button_Special.Enabled = True
-			Case 3
+			Case enumMode.Timer
 				Label_Mode.Text = "タイマ"
 				Button_Week.Enabled = True
 				Button_Year.Enabled = True
 				Button_Special.Enabled = True
-			Case 4
+			Case enumMode.Repeat
 				Label_Mode.Text = "繰返し"
 				Button_Week.Enabled = True
 				Button_Year.Enabled = False

@@ -94,7 +94,7 @@ L1:
         ' Copy works only for time-signal and chime circuits. Load enables the button for the same
         ' two modes.
         Select Case CircuitMode(EditCircuitNO).Mode
-            Case 1, 2 ''報時、チャイム 回路
+            Case enumMode.Hozi, enumMode.Chime ''報時、チャイム 回路
                 Form_Copy.ShowDialog()
                 Form_Copy.Dispose()
         End Select
@@ -166,8 +166,8 @@ L1:
         With dgvList.SelectedRows(0)
             ' Modes 0 and 4 open no dialog, so Edit does nothing for those circuits.
             Select Case CircuitMode(CInt(Label_Circuit.Text)).Mode
-                Case 0 ''回路が設定なし の場合
-                Case 1 ''報時 回路 の場合
+                Case enumMode.None ''回路が設定なし の場合
+                Case enumMode.Hozi ''報時 回路 の場合
                     'ID取得
                     EditID = CShort(.Cells("ID").Value)
                     ' 編集する回路番号をセット
@@ -199,7 +199,7 @@ L1:
                     ' Disposing after ShowDialog means the next use of the form builds a new
                     ' default instance with fresh fields.
                     Form_EditTime.Dispose()
-                Case 2 ''チャイム 回路 の場合
+                Case enumMode.Chime ''チャイム 回路 の場合
                     'ID取得
                     EditID = CShort(.Cells("ID").Value)
                     ' 編集する回路番号をセット
@@ -229,7 +229,7 @@ L1:
                     ' 時刻入力・設定画面へ
                     Form_EditTime.ShowDialog()
                     Form_EditTime.Dispose()
-                Case 3 ''タイマ 回路の場合
+                Case enumMode.Timer ''タイマ 回路の場合
                     'ID取得
                     EditID = CShort(.Cells("ID").Value)
                     ' 編集する回路番号をセット
@@ -276,8 +276,8 @@ L1:
 
         ' Modes 0 and 4 fall through without opening a dialog.
         Select Case CircuitMode(CInt(Label_Circuit.Text)).Mode
-            Case 0 ''回路が設定なし の場合
-            Case 1, 2 ''回路が報時、チャイム の場合
+            Case enumMode.None ''回路が設定なし の場合
+            Case enumMode.Hozi, enumMode.Chime ''回路が報時、チャイム の場合
                 ' 編集するIDをリセット
                 EditID = 0
                 ' 編集する回路番号をセット
@@ -307,7 +307,7 @@ L1:
                 ' 時刻入力・設定画面へ
                 Form_EditTime.ShowDialog()
                 Form_EditTime.Dispose()
-            Case 3 ''回路がタイマ の場合
+            Case enumMode.Timer ''回路がタイマ の場合
                 ' 編集するIDをリセット
                 EditID = 0
                 ' 編集する回路番号をセット
@@ -373,19 +373,19 @@ L1:
         Label_Circuit.Text = CStr(EditCircuitNO)
 
         Select Case CircuitMode(EditCircuitNO).Mode
-            Case 0
+            Case enumMode.None
                 Label_Mode.Text = ""
                 Button_Copy.Enabled = False
-            Case 1
+            Case enumMode.Hozi
                 Label_Mode.Text = "報時"
                 Button_Copy.Enabled = True
-            Case 2
+            Case enumMode.Chime
                 Label_Mode.Text = "チャイム"
                 Button_Copy.Enabled = True
-            Case 3
+            Case enumMode.Timer
                 Label_Mode.Text = "タイマ"
                 Button_Copy.Enabled = False
-            Case 4
+            Case enumMode.Repeat
                 Label_Mode.Text = "繰返し"
                 Button_Copy.Enabled = False
         End Select

@@ -92,15 +92,15 @@ ErrorHandler:
         Select Case CircuitMode(CInt(Combo_Circuit.Text)).Mode
             ' Mode 0 clears the label, and a mode outside 0 to 4 leaves the previous text in
             ' place.
-            Case 0
+            Case enumMode.None
                 Label_Mode.Text = ""
-            Case 1
+            Case enumMode.Hozi
                 Label_Mode.Text = "報時"
-            Case 2
+            Case enumMode.Chime
                 Label_Mode.Text = "チャイム"
-            Case 3
+            Case enumMode.Timer
                 Label_Mode.Text = "タイマ"
-            Case 4
+            Case enumMode.Repeat
                 Label_Mode.Text = "繰返し"
         End Select
 
@@ -122,7 +122,7 @@ ErrorHandler:
         For CalendarCircuit = 1 To 8
             ' Only circuits 1 to 8 whose mode is 1, 2 or 3 are listed, so a circuit in mode 0 or 4
             ' cannot be chosen on this screen.
-            If CircuitMode(CalendarCircuit).Mode <> 0 And CircuitMode(CalendarCircuit).Mode < 4 Then
+            If CircuitMode(CalendarCircuit).Mode <> enumMode.None And CircuitMode(CalendarCircuit).Mode < enumMode.Repeat Then
                 Combo_Circuit.Items.Add(CStr(CalendarCircuit))
             End If
         Next

@@ -24,7 +24,7 @@ Module M_GetValue
         ProgramEnable = False
         ' Returns True as soon as any of circuits 1–8 has a nonzero mode.
         For CircuitNO As Short = 1 To 8
-            If CircuitMode(CircuitNO).Mode <> 0 Then
+            If CircuitMode(CircuitNO).Mode <> enumMode.None Then
                 ProgramEnable = True
                 Exit For
             End If

@@ -16,7 +16,7 @@ Module M_SetValue
         ' Index 0 is reset as well as circuits 1 to 8.
         For i = 0 To 8
             With CircuitMode(i)
-                .Mode = 0        '設定モード
+                .Mode = enumMode.None        '設定モード
                 .Time = 99       '設定日数
             End With
         Next i
@@ -185,7 +185,7 @@ ERROR_EXIT:
             Next
 
             ' Only mode 2 shows seconds: 9:05:30 shows as " 9:05.30", otherwise as " 9:05".
-            If CircuitMode(Circuit).Mode = 2 Then
+            If CircuitMode(Circuit).Mode = enumMode.Chime Then
                 For Each w As WeekRecord In query
                     Dim sTimeOFF As String = String.Format("{0,2}", w.TimeOFFH) + ":" + w.TimeOFFM.ToString("00")
                     Dim sTimeON As String = String.Format("{0,2}", w.TimeONH) + ":" + w.TimeONM.ToString("00") + "." + w.TimeONS.ToString("00")
@@ -256,7 +256,7 @@ ERROR_EXIT:
 
         With CircuitMode(Circuit)
             Select Case .Mode
-                Case 2
+                Case enumMode.Chime
 
                     '********************************************************************
                     ' 自動特殊(Auto Special)・・・T_Week上は全てOFFに対してONしかない
@@ -402,7 +402,7 @@ ERROR_EXIT:
 
                             ' Mode 1 merges by start day only, the same way as mode 2. The end day
                             ' is not checked.
-                            If CircuitMode(Circuit).Mode = 1 Then
+                            If CircuitMode(Circuit).Mode = enumMode.Hozi Then
                                 '********************************************************************
                                 ' サイクリック(Cyclic)の処理
                                 '********************************************************************
@@ -528,7 +528,7 @@ ERROR_EXIT:
         ' set.
         Dim dt As DataTable = New DataTable
 
-        If CircuitMode(Circuit).Mode = 2 Then
+        If CircuitMode(Circuit).Mode = enumMode.Chime Then
             '********************************************************************
             '自動特殊の時(Auto Special)
             '********************************************************************
@@ -591,7 +591,7 @@ ERROR_EXIT:
                 ' Here Yobi is a single day 0 to 6. Only records starting on that day are listed,
                 ' and special-day records are left out.
                 Select Case CircuitMode(Circuit).Mode
-                    Case 2
+                    Case enumMode.Chime
                         '********************************************************************
                         ' 自動特殊(Auto Special)
                         '********************************************************************
@@ -683,7 +683,7 @@ ERROR_EXIT:
             '****************************************************************
             With CircuitMode(CInt(Form_Week.Combo_Circuit.Text))
                 Select Case .Mode
-                    Case 1
+                    Case enumMode.Hozi
                         '********************************************************************
                         ' 通常(Normal)
                         '********************************************************************
@@ -698,7 +698,7 @@ ERROR_EXIT:
                         Form_Week.dgvList.Columns("終了時刻").Visible = False
                         Form_Week.dgvList.Columns("開始時刻").HeaderText = " 時 刻"
                         Form_Week.dgvList.Columns("開始時刻").Width = 120
-                    Case 2
+                    Case enumMode.Chime
                         '********************************************************************
                         ' チャイム(Chime)
                         '********************************************************************
@@ -714,7 +714,7 @@ ERROR_EXIT:
                         Form_Week.dgvList.Columns("開始時刻").Width = 120
                         Form_Week.dgvList.Columns("ChimeNO").HeaderText = " 曲番号"
                         Form_Week.dgvList.Columns("ChimeNO").Width = 120
-                    Case 3
+                    Case enumMode.Timer
                         '********************************************************************
                         ' 特殊手動タイマー(Manual Special)
                         '********************************************************************
@@ -742,7 +742,7 @@ ERROR_EXIT:
                         Form_Week.dgvList.Columns("終了時刻").HeaderText = " 終了時刻"
                         Form_Week.dgvList.Columns("開始時刻").Width = 120
                         Form_Week.dgvList.Columns("終了時刻").Width = 120
-                    Case 4
+                    Case enumMode.Repeat
                         '********************************************************************
                         ' サイクリック(Cyclic)、手動(Manual)
                         '********************************************************************
@@ -807,7 +807,7 @@ ERROR_EXIT:
             '****************************************************************
             With CircuitMode(CInt(Form_Special.Label_Circuit.Text))
                 Select Case .Mode
-                    Case 1
+                    Case enumMode.Hozi
                         '********************************************************************
                         ' 通常(Normal)
                         '********************************************************************
@@ -819,7 +819,7 @@ ERROR_EXIT:
                         Form_Special.dgvList.Columns("終了時刻").Visible = False
                         Form_Special.dgvList.Columns("開始時刻").HeaderText = " 時 刻"
                         Form_Special.dgvList.Columns("開始時刻").Width = 120
-                    Case 2
+                    Case enumMode.Chime
                         '********************************************************************
                         ' チャイム(Chime)
                         '********************************************************************
@@ -833,7 +833,7 @@ ERROR_EXIT:
                         Form_Special.dgvList.Columns("開始時刻").Width = 120
                         Form_Special.dgvList.Columns("ChimeNO").HeaderText = " 曲番号"
                         Form_Special.dgvList.Columns("ChimeNO").Width = 120
-                    Case 3
+                    Case enumMode.Timer
                         '********************************************************************
                         ' 手動(Manual)
                         '********************************************************************
@@ -1077,7 +1077,7 @@ ERROR_EXIT:
             Dim vTimeSet = Sub(ByRef r As WeekRecord, ByRef s As String)
                                ' Seconds appear only in mode 2. Example: 7:30:15 with chime 3
                                ' gives " 7:30.15 曲3" in mode 2 and " 7:30 曲3" otherwise.
-                               s = String.Format("{0,2}", r.TimeONH) + ":" + r.TimeONM.ToString("00") & IIf(CircuitMode(CircuitNO).Mode = 2, "." + r.TimeONS.ToString("00"), "")
+                               s = String.Format("{0,2}", r.TimeONH) + ":" + r.TimeONM.ToString("00") & IIf(CircuitMode(CircuitNO).Mode = enumMode.Chime, "." + r.TimeONS.ToString("00"), "")
                                ' ChimeNO 0 adds no chime text.
                                If r.ChimeNO <> 0 Then
                                    s = s & " 曲" & r.ChimeNO
@@ -1113,7 +1113,7 @@ ERROR_EXIT:
             For vRowNo = 1 To Max_Count
                 ' Modes other than 1 to 4 write nothing, so T_WeekPTable stays empty.
                 Select Case CircuitMode(CircuitNO).Mode
-                    Case 1, 2
+                    Case enumMode.Hozi, enumMode.Chime
                         If vSunCount < querySun.Length Then
                             vBegin()
                             ' The cell is passed ByRef, and the lambda's text reaches the row only
@@ -1152,7 +1152,7 @@ ERROR_EXIT:
                             vSatCount = vSatCount + 1
                         End If
 
-                    Case 3, 4
+                    Case enumMode.Timer, enumMode.Repeat
                         '********************************************************************
                         ' 開始～終了時刻で表示内容を作る
                         '********************************************************************
@@ -1472,16 +1472,16 @@ ERROR_EXIT:
                 '***************************************************************
                 With CircuitMode(CircuitNO)
                     Select Case .Mode
-                        Case 1
+                        Case enumMode.Hozi
                             vRegister.TimeS = String.Format("{0,2}", r.TimeONH) + ":" + r.TimeONM.ToString("00")
-                        Case 2
+                        Case enumMode.Chime
                             ' Example: 8:00:00 with chime 2 gives " 8:00.00 曲2". Unlike the weekly
                             ' sheet, the chime text is added even for ChimeNO 0.
                             vRegister.TimeS = String.Format("{0,2}", r.TimeONH) + ":" + r.TimeONM.ToString("00") + "." + r.TimeONS.ToString("00") + " 曲" & r.ChimeNO
-                        Case 3
+                        Case enumMode.Timer
                             vRegister.TimeS = String.Format("{0,2}", r.TimeONH) + ":" + r.TimeONM.ToString("00") + "～" +
                             String.Format("{0,2}", r.TimeOFFH) + ":" + r.TimeOFFM.ToString("00")
-                        Case 4
+                        Case enumMode.Repeat
                             ' Example: 12:00 to 13:00 with Repeat 30 gives "12:00～13:00 30分間隔".
                             vRegister.TimeS = String.Format("{0,2}", r.TimeONH) + ":" + r.TimeONM.ToString("00") + "～" +
                             String.Format("{0,2}", r.TimeOFFH) + ":" + r.TimeOFFM.ToString("00") + " " & r.Repeat & "分間隔"
