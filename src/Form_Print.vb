@@ -19,7 +19,7 @@ Friend Class Form_Print
 
 		' 2 is the special program, 1 weekly and 3 yearly. It is set even when the check below
 		' stops the print.
-		PrintMode = 2
+		PrintMode = MODE_PRINT.SpecialP
 
 		'回路が選択されているか
 		If Combo_Circuit.Text = "" Then
@@ -61,7 +61,7 @@ ErrorHandler:
 
 		On Error GoTo ErrorHandler
 
-		PrintMode = 1
+		PrintMode = MODE_PRINT.WeekP
 
 		'回路が選択されているか
 		If Combo_Circuit.Text = "" Then
@@ -100,7 +100,7 @@ ErrorHandler:
 
 		On Error GoTo ErrorHandler
 
-		PrintMode = 3
+		PrintMode = MODE_PRINT.YearP
 
 		'回路が選択されているか
 		If Combo_Circuit.Text = "" Then

@@ -18,7 +18,7 @@ Partial Friend Class Form_PrintSelect
 		Select Case PrintMode
 
 			'週間プログラム印刷
-			Case 1
+			Case MODE_PRINT.WeekP
 
 				If MsgBox("週間プログラムを印刷します。" & vbCrLf & "よろしいですか？", MsgBoxStyle.YesNo + MsgBoxStyle.Question, "プログラム印刷") = MsgBoxResult.Yes Then
 
@@ -48,7 +48,7 @@ Partial Friend Class Form_PrintSelect
 				End If
 
 				'特殊プログラム印刷
-			Case 2
+			Case MODE_PRINT.SpecialP
 
 				If MsgBox("特殊プログラムを印刷します。" & vbCrLf & "よろしいですか？", MsgBoxStyle.YesNo + MsgBoxStyle.Question, "プログラム印刷") = MsgBoxResult.Yes Then
 
@@ -73,7 +73,7 @@ Partial Friend Class Form_PrintSelect
 				End If
 
 				'年間プログラム印刷
-			Case 3
+			Case MODE_PRINT.YearP
 
 				' The list is DropDownList, so a selected index means Text is one of the added
 				' items.
@@ -139,7 +139,7 @@ L1:
 		Select Case PrintMode
 
 			'週間プログラム印刷
-			Case 1
+			Case MODE_PRINT.WeekP
 
 				Text = "週間プログラム印刷"
 				Label_Titile.Text = "週間プログラム印刷"
@@ -156,7 +156,7 @@ L1:
 				Height = 190
 
 				'特殊プログラム印刷
-			Case 2
+			Case MODE_PRINT.SpecialP
 
 				Text = "特殊プログラム印刷"
 				Label_Titile.Text = "特殊プログラム印刷"
@@ -173,7 +173,7 @@ L1:
 				Height = 190
 
 				'年間プログラム印刷
-			Case 3
+			Case MODE_PRINT.YearP
 
 				Text = "年間プログラム印刷"
 				Label_Titile.Text = "年間プログラム印刷"
