@@ -39,7 +39,7 @@ Friend Class Form_EditTime
 			Dim SearchResult As List(Of WeekRecord) = Nothing
 
 			'平日か判断する
-			If EditYobiON = 7 Then
+			If EditYobiON = YobiAll Then
 				'編集か判定する
 				If EditFlg = False Then
 					'新規なら、新規作成カウント数だけ繰り返す
@@ -48,13 +48,13 @@ Friend Class Form_EditTime
 							'ディストリビュータなら既存データなし
 							SearchResult = (From w As WeekRecord In T_WeekTable _
 									Where w.CircuitNO = EditCircuitNO And w.SpecialNO = EditSpecialNO And w.TimeONH = nudHour.Value _
-									And w.TimeONM = nudMinute.Value And w.YobiON <> 0 And w.YobiON <> 6 _
+									And w.TimeONM = nudMinute.Value And w.YobiON <> YobiSun And w.YobiON <> YobiSat _
 									Order By w.TimeONH, w.TimeONM, w.YobiON Select w).ToList
 						Case enumMode.Chime
 							'チャイムなら既存データなし
 							SearchResult = (From w As WeekRecord In T_WeekTable _
 								Where w.CircuitNO = EditCircuitNO And w.SpecialNO = EditSpecialNO And w.ChimeNO = nudChime.Value _
-								And w.TimeONH = nudHour.Value And w.TimeONM = nudMinute.Value And w.TimeONS = nudSecond.Value And w.YobiON <> 0 And w.YobiON <> 6 _
+								And w.TimeONH = nudHour.Value And w.TimeONM = nudMinute.Value And w.TimeONS = nudSecond.Value And w.YobiON <> YobiSun And w.YobiON <> YobiSat _
 								Order By w.TimeONH, w.TimeONM, w.TimeONS, w.YobiON Select w).ToList
 					End Select
 				Else
@@ -64,17 +64,17 @@ Friend Class Form_EditTime
 							'ディストリビュータなら既存データカウント数だけ繰り返す
 							SearchResult = (From w As WeekRecord In T_WeekTable _
 									Where w.CircuitNO = EditCircuitNO And w.SpecialNO = EditSpecialNO And w.TimeONH = EditTimeONH _
-									And w.TimeONM = EditTimeONM And w.YobiON <> 0 And w.YobiON <> 6 _
+									And w.TimeONM = EditTimeONM And w.YobiON <> YobiSun And w.YobiON <> YobiSat _
 									Order By w.TimeONH, w.TimeONM, w.YobiON Select w).ToList
 						Case enumMode.Chime
 							'チャイムなら既存データカウント数だけ繰り返す
 							SearchResult = (From w As WeekRecord In T_WeekTable _
 									Where w.CircuitNO = EditCircuitNO And w.SpecialNO = EditSpecialNO And w.ChimeNO = EditChimeNO _
-									And w.TimeONH = EditTimeONH And w.TimeONM = EditTimeONM And w.TimeONS = EditTimeONS And w.YobiON <> 0 And w.YobiON <> 6 _
+									And w.TimeONH = EditTimeONH And w.TimeONM = EditTimeONM And w.TimeONS = EditTimeONS And w.YobiON <> YobiSun And w.YobiON <> YobiSat _
 									Order By w.TimeONH, w.TimeONM, w.TimeONS, w.YobiON Select w).ToList
 					End Select
 				End If
-			ElseIf EditYobiON = 8 Then
+			ElseIf EditYobiON = YobiAllWeek Then
 				'毎日なら毎日用の処理
 				If EditFlg = False Then
 					'新規なら、新規作成カウント数だけ繰り返す
@@ -137,18 +137,18 @@ Friend Class Form_EditTime
 			'曜日の範囲を決める
 			Select Case EditYobiON
 				' Values outside 0 to 8 leave both bounds at 0, so the loop runs once for day 0.
-				Case 0 To 6
+				Case YobiSun To YobiSat
 					'一日の場合
 					StartYobiON = EditYobiON
 					EndYobiON = EditYobiON
-				Case 7
+				Case YobiAll
 					'平日の場合
-					StartYobiON = 1
-					EndYobiON = 5
-				Case 8
+					StartYobiON = YobiMon
+					EndYobiON = YobiFri
+				Case YobiAllWeek
 					'毎日の場合
-					StartYobiON = 0
-					EndYobiON = 6
+					StartYobiON = YobiSun
+					EndYobiON = YobiSat
 			End Select
 			'新規なら、新規作成カウント数だけ繰り返す
 			If SearchResult Is Nothing OrElse SearchResult.Count = 0 Then

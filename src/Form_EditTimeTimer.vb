@@ -57,7 +57,7 @@ Friend Class Form_EditTimeTimer
                                              w.TimeONM = nudMinuteON.Value And _
                                              w.TimeOFFH = nudHourOFF.Value And _
                                              w.TimeOFFM = nudMinuteOFF.Value And _
-                                             w.YobiON <> 0 And w.YobiON <> 6 _
+                                             w.YobiON <> YobiSun And w.YobiON <> YobiSat _
                                        Order By w.TimeONH, w.TimeONM, w.YobiON, w.Repeat Select w).ToList
 
                 Else
@@ -71,7 +71,7 @@ Friend Class Form_EditTimeTimer
                                              w.TimeONM = EditTimeONM And _
                                              w.TimeOFFH = EditTimeOFFH And _
                                              w.TimeOFFM = EditTimeOFFM And _
-                                             w.YobiON <> 0 And w.YobiON <> 6 _
+                                             w.YobiON <> YobiSun And w.YobiON <> YobiSat _
                                        Order By w.TimeONH, w.TimeONM, w.YobiON, w.Repeat Select w).ToList
 
                 End If

@@ -178,10 +178,10 @@ L1:
             ' 平日 is index 7. Matching rows are found by value, not by ID. Every normal row of this
             ' circuit with the same repeat, chime number and times is removed, except rows on day
             ' 0 or 6. That includes an identical entry that was added on a single weekday.
-            Case 7
+            Case M_Data.YobiAll
                 'DataGridViewで表示されている件数分繰り返し
                 Dim tmpData = From w In M_Data.T_WeekTable
-                              Where w.CircuitNO = M_Definition.EditCircuitNO And w.SpecialNO = 0 And w.Repeat = M_Definition.EditRepeat And w.ChimeNO = M_Definition.EditChimeNO And w.TimeONH = M_Definition.EditTimeONH And w.TimeONM = M_Definition.EditTimeONM And w.TimeONS = M_Definition.EditTimeONS And w.TimeOFFH = M_Definition.EditTimeOFFH And w.TimeOFFM = M_Definition.EditTimeOFFM And w.YobiON <> 0 And w.YobiON <> 6
+                              Where w.CircuitNO = M_Definition.EditCircuitNO And w.SpecialNO = 0 And w.Repeat = M_Definition.EditRepeat And w.ChimeNO = M_Definition.EditChimeNO And w.TimeONH = M_Definition.EditTimeONH And w.TimeONM = M_Definition.EditTimeONM And w.TimeONS = M_Definition.EditTimeONS And w.TimeOFFH = M_Definition.EditTimeOFFH And w.TimeOFFM = M_Definition.EditTimeOFFM And w.YobiON <> M_Data.YobiSun And w.YobiON <> M_Data.YobiSat
                               Order By w.YobiON
                               Select w
 
@@ -192,7 +192,7 @@ L1:
 
             ' 毎日 is index 8. There is no day filter here, so every normal row of this circuit
             ' whose values equal the selected one is removed from all days.
-            Case 8
+            Case M_Data.YobiAllWeek
                 'DataGridViewで表示されている件数分繰り返し
                 Dim tmpData = From w In M_Data.T_WeekTable
                               Where w.CircuitNO = M_Definition.EditCircuitNO And w.SpecialNO = 0 And w.Repeat = M_Definition.EditRepeat And w.ChimeNO = M_Definition.EditChimeNO And w.TimeONH = M_Definition.EditTimeONH And w.TimeONM = M_Definition.EditTimeONM And w.TimeONS = M_Definition.EditTimeONS And w.TimeOFFH = M_Definition.EditTimeOFFH And w.TimeOFFM = M_Definition.EditTimeOFFM
@@ -294,45 +294,45 @@ L1:
                 ' equals SelectedIndex. Unmatched text leaves EditYobiON unchanged.
                 Select Case Combo_Yobi.Text
                     Case "日"
-                        M_Definition.EditYobiON = 0
+                        M_Definition.EditYobiON = M_Data.YobiSun
                     Case "月"
-                        M_Definition.EditYobiON = 1
+                        M_Definition.EditYobiON = M_Data.YobiMon
                     Case "火"
-                        M_Definition.EditYobiON = 2
+                        M_Definition.EditYobiON = M_Data.YobiTue
                     Case "水"
-                        M_Definition.EditYobiON = 3
+                        M_Definition.EditYobiON = M_Data.YobiWed
                     Case "木"
-                        M_Definition.EditYobiON = 4
+                        M_Definition.EditYobiON = M_Data.YobiThu
                     Case "金"
-                        M_Definition.EditYobiON = 5
+                        M_Definition.EditYobiON = M_Data.YobiFri
                     Case "土"
-                        M_Definition.EditYobiON = 6
+                        M_Definition.EditYobiON = M_Data.YobiSat
                     Case "平日"
-                        M_Definition.EditYobiON = 7
+                        M_Definition.EditYobiON = M_Data.YobiAll
                     Case "毎日"
-                        M_Definition.EditYobiON = 8
+                        M_Definition.EditYobiON = M_Data.YobiAllWeek
                 End Select
                 ' The end day comes from the grid text. Text outside the nine names leaves
                 ' EditYobiOFF at whatever value it held before.
                 Select Case dgvRow.Cells("終了曜日").Value
                     Case "日"
-                        M_Definition.EditYobiOFF = 0
+                        M_Definition.EditYobiOFF = M_Data.YobiSun
                     Case "月"
-                        M_Definition.EditYobiOFF = 1
+                        M_Definition.EditYobiOFF = M_Data.YobiMon
                     Case "火"
-                        M_Definition.EditYobiOFF = 2
+                        M_Definition.EditYobiOFF = M_Data.YobiTue
                     Case "水"
-                        M_Definition.EditYobiOFF = 3
+                        M_Definition.EditYobiOFF = M_Data.YobiWed
                     Case "木"
-                        M_Definition.EditYobiOFF = 4
+                        M_Definition.EditYobiOFF = M_Data.YobiThu
                     Case "金"
-                        M_Definition.EditYobiOFF = 5
+                        M_Definition.EditYobiOFF = M_Data.YobiFri
                     Case "土"
-                        M_Definition.EditYobiOFF = 6
+                        M_Definition.EditYobiOFF = M_Data.YobiSat
                     Case "平日"
-                        M_Definition.EditYobiOFF = 7
+                        M_Definition.EditYobiOFF = M_Data.YobiAll
                     Case "毎日"
-                        M_Definition.EditYobiOFF = 8
+                        M_Definition.EditYobiOFF = M_Data.YobiAllWeek
                 End Select
                 M_Definition.EditTimeONH = Microsoft.VisualBasic.Left(dgvRow.Cells("開始時刻").Value, 2)
                 M_Definition.EditTimeONM = Microsoft.VisualBasic.Mid(dgvRow.Cells("開始時刻").Value, 4, 2)
@@ -351,43 +351,43 @@ L1:
                 M_Definition.EditChimeNO = 0                                'チャイムNo.（繰り返しモードは常に0）
                 Select Case Combo_Yobi.Text
                     Case "日"
-                        M_Definition.EditYobiON = 0
+                        M_Definition.EditYobiON = M_Data.YobiSun
                     Case "月"
-                        M_Definition.EditYobiON = 1
+                        M_Definition.EditYobiON = M_Data.YobiMon
                     Case "火"
-                        M_Definition.EditYobiON = 2
+                        M_Definition.EditYobiON = M_Data.YobiTue
                     Case "水"
-                        M_Definition.EditYobiON = 3
+                        M_Definition.EditYobiON = M_Data.YobiWed
                     Case "木"
-                        M_Definition.EditYobiON = 4
+                        M_Definition.EditYobiON = M_Data.YobiThu
                     Case "金"
-                        M_Definition.EditYobiON = 5
+                        M_Definition.EditYobiON = M_Data.YobiFri
                     Case "土"
-                        M_Definition.EditYobiON = 6
+                        M_Definition.EditYobiON = M_Data.YobiSat
                     Case "平日"
-                        M_Definition.EditYobiON = 7
+                        M_Definition.EditYobiON = M_Data.YobiAll
                     Case "毎日"
-                        M_Definition.EditYobiON = 8
+                        M_Definition.EditYobiON = M_Data.YobiAllWeek
                 End Select
                 Select Case dgvRow.Cells("終了曜日").Value
                     Case "日"
-                        M_Definition.EditYobiOFF = 0
+                        M_Definition.EditYobiOFF = M_Data.YobiSun
                     Case "月"
-                        M_Definition.EditYobiOFF = 1
+                        M_Definition.EditYobiOFF = M_Data.YobiMon
                     Case "火"
-                        M_Definition.EditYobiOFF = 2
+                        M_Definition.EditYobiOFF = M_Data.YobiTue
                     Case "水"
-                        M_Definition.EditYobiOFF = 3
+                        M_Definition.EditYobiOFF = M_Data.YobiWed
                     Case "木"
-                        M_Definition.EditYobiOFF = 4
+                        M_Definition.EditYobiOFF = M_Data.YobiThu
                     Case "金"
-                        M_Definition.EditYobiOFF = 5
+                        M_Definition.EditYobiOFF = M_Data.YobiFri
                     Case "土"
-                        M_Definition.EditYobiOFF = 6
+                        M_Definition.EditYobiOFF = M_Data.YobiSat
                     Case "平日"
-                        M_Definition.EditYobiOFF = 7
+                        M_Definition.EditYobiOFF = M_Data.YobiAll
                     Case "毎日"
-                        M_Definition.EditYobiOFF = 8
+                        M_Definition.EditYobiOFF = M_Data.YobiAllWeek
                 End Select
                 M_Definition.EditTimeONH = Microsoft.VisualBasic.Left(dgvRow.Cells("開始時刻").Value, 2)
                 M_Definition.EditTimeONM = Microsoft.VisualBasic.Mid(dgvRow.Cells("開始時刻").Value, 4, 2)
@@ -501,7 +501,7 @@ L0:
                 'パルス幅表示
                 Label_Pulse.Text = M_Definition.CircuitMode(Combo_Circuit.Text).Time & "秒"
                 '"平日"or"毎日"ならコピーを未活性化
-                If Combo_Yobi.SelectedIndex = 7 Or Combo_Yobi.SelectedIndex = 8 Then
+                If Combo_Yobi.SelectedIndex = M_Data.YobiAll Or Combo_Yobi.SelectedIndex = M_Data.YobiAllWeek Then
                     ' Copy is enabled only for 報時/チャイム circuits on a single day (index 0 to 6).
                     ' The weekday handler applies the same rule, so the two must be kept alike.
                     Button_Copy.Enabled = False
@@ -515,7 +515,7 @@ L0:
                 'パルス幅表示
                 Label_Pulse.Text = M_Definition.CircuitMode(Combo_Circuit.Text).Time & "秒"
                 '"平日"or"毎日"ならコピーを未活性化
-                If Combo_Yobi.SelectedIndex = 7 Or Combo_Yobi.SelectedIndex = 8 Then
+                If Combo_Yobi.SelectedIndex = M_Data.YobiAll Or Combo_Yobi.SelectedIndex = M_Data.YobiAllWeek Then
                     Button_Copy.Enabled = False
                 Else
                     Button_Copy.Enabled = True
@@ -561,7 +561,7 @@ L0:
         '回路が報時／チャイムモードでかつ曜日が"平日" or "毎日"でない場合、コピーボタンを活性化
         If (M_Definition.CircuitMode(Combo_Circuit.Text).Mode = M_Definition.enumMode.Hozi Or
             M_Definition.CircuitMode(Combo_Circuit.Text).Mode = M_Definition.enumMode.Chime) _
-            And Combo_Yobi.SelectedIndex <> 7 And Combo_Yobi.SelectedIndex <> 8 Then
+            And Combo_Yobi.SelectedIndex <> M_Data.YobiAll And Combo_Yobi.SelectedIndex <> M_Data.YobiAllWeek Then
             ' Same rule as in the circuit handler: 報時/チャイム mode and a single day only.
             Button_Copy.Enabled = True
         Else

@@ -261,13 +261,13 @@ ERROR_EXIT:
                     '********************************************************************
                     ' 自動特殊(Auto Special)・・・T_Week上は全てOFFに対してONしかない
                     '********************************************************************
-                    If Yobi = 7 Then
+                    If Yobi = YobiAll Then
                         '****************************************************************
                         ' 全曜日の場合
                         '****************************************************************
                         query = (From w As WeekRecord
                                  In T_WeekTable
-                                 Where w.CircuitNO = Circuit And w.SpecialNO = 0 And w.YobiON <> 0 And Not (w.YobiON = 6)
+                                 Where w.CircuitNO = Circuit And w.SpecialNO = 0 And w.YobiON <> YobiSun And Not (w.YobiON = YobiSat)
                                  Order By w.TimeONH, w.TimeONM, w.TimeONS, w.ChimeNO, w.YobiON
                                  Select w)
                     Else
@@ -310,11 +310,11 @@ ERROR_EXIT:
                                 '****************************************************************
                                 ' 曜日と行番号が一致した時の処理
                                 '****************************************************************
-                                If Yobi = 7 Then
+                                If Yobi = YobiAll Then
                                     ' Friday (5) closes a Monday-to-Friday run. Exactly one merged
                                     ' row is added, and vRow goes back to 1, so a repeated Friday
                                     ' record cannot add a second row.
-                                    If vWeek.YobiON = 5 Then
+                                    If vWeek.YobiON = YobiFri Then
                                         vWeekT = New T_WeekT(0, Circuit, 0, vWeek.Repeat, vWeek.ChimeNO, 0, 0, vWeek.TimeONH, vWeek.TimeONM, vWeek.TimeONS, vWeek.TimeOFFH, vWeek.TimeOFFM)
                                         T_WeekTTable.Add(vWeekT)
                                         vRow = 1 ' +ONを同じにする
@@ -322,7 +322,7 @@ ERROR_EXIT:
                                 Else
                                     ' With Yobi 8 the run must cover Sunday (0) through Saturday
                                     ' (6), and Saturday closes it.
-                                    If vWeek.YobiON = 6 Then
+                                    If vWeek.YobiON = YobiSat Then
                                         vWeekTT = New T_WeekT(0, Circuit, 0, vWeek.Repeat, vWeek.ChimeNO, 0, 0, vWeek.TimeONH, vWeek.TimeONM, vWeek.TimeONS, vWeek.TimeOFFH, vWeek.TimeOFFM)
                                         T_WeekTTable.Add(vWeekTT)
                                         vRow = 0
@@ -332,7 +332,7 @@ ERROR_EXIT:
                                 ' A gap in the days resets vRow. Because days arrive in ascending
                                 ' order, a broken run cannot reach the closing day again within
                                 ' the same group, so each group gives at most one merged row.
-                                If Yobi = 7 Then
+                                If Yobi = YobiAll Then
                                     vRow = 1 ' +ONを異なる
                                 Else
                                     vRow = 0 ' +ONを異なる
@@ -343,7 +343,7 @@ ERROR_EXIT:
                             ' day of the set (1 for Yobi 7, 0 for Yobi 8) without checking its own
                             ' day, so a group whose first record is, for example, Tuesday is never
                             ' merged.
-                            If Yobi = 7 Then
+                            If Yobi = YobiAll Then
                                 vRow = 1 ' +ONを異なる
                             Else
                                 vRow = 0 ' +ONを異なる
@@ -361,13 +361,13 @@ ERROR_EXIT:
                     '********************************************************************
                     ' Else(Default) サイクリック、手動特殊モード
                     '********************************************************************
-                    If Yobi = 7 Then
+                    If Yobi = YobiAll Then
                         '***************************************************************
                         ' 全曜日の場合
                         '***************************************************************
                         query = (From w As WeekRecord
                                  In T_WeekTable
-                                 Where w.CircuitNO = Circuit And w.SpecialNO = 0 And w.YobiON <> 0 And Not (w.YobiON = 6)
+                                 Where w.CircuitNO = Circuit And w.SpecialNO = 0 And w.YobiON <> YobiSun And Not (w.YobiON = YobiSat)
                                  Order By w.TimeONH, w.TimeONM, w.TimeONS, w.TimeOFFH, w.TimeOFFM, w.ChimeNO, w.YobiON
                                  Select w)
                     Else
@@ -410,21 +410,21 @@ ERROR_EXIT:
                                     '****************************************************************
                                     ' 曜日と行番号が一致した時
                                     '****************************************************************
-                                    If Yobi = 7 Then
-                                        If vWeek.YobiON = 5 Then
+                                    If Yobi = YobiAll Then
+                                        If vWeek.YobiON = YobiFri Then
                                             vWeekT = New T_WeekT(0, Circuit, 0, vWeek.Repeat, vWeek.ChimeNO, 0, 0, vWeek.TimeONH, vWeek.TimeONM, vWeek.TimeONS, vWeek.TimeOFFH, vWeek.TimeOFFM)
                                             T_WeekTTable.Add(vWeekT)
                                             vRow = 1
                                         End If
                                     Else
-                                        If vWeek.YobiON = 6 Then
+                                        If vWeek.YobiON = YobiSat Then
                                             vWeekTT = New T_WeekT(0, Circuit, 0, vWeek.Repeat, vWeek.ChimeNO, 0, 0, vWeek.TimeONH, vWeek.TimeONM, vWeek.TimeONS, vWeek.TimeOFFH, vWeek.TimeOFFM)
                                             T_WeekTTable.Add(vWeekTT)
                                             vRow = 0
                                         End If
                                     End If
                                 Else
-                                    If Yobi = 7 Then
+                                    If Yobi = YobiAll Then
                                         vRow = 1 ' +ONを異なる
                                     Else
                                         vRow = 0 ' +ONを異なる
@@ -440,19 +440,19 @@ ERROR_EXIT:
                                     ' ONとOFFが同じ曜日で、且つ終了曜日と行番号が一致した時
                                     ' (該当曜日外曜日を作LOOPする為)
                                     '****************************************************************
-                                    If Yobi = 7 Then
+                                    If Yobi = YobiAll Then
                                         ' Entry ending on its start day: same closing rules as
                                         ' mode 1 (Friday for Yobi 7, Saturday for Yobi 8). YobiOFF
                                         ' is not in the group key, so one run may mix same-day and
                                         ' next-day entries, and each record is tested by its own
                                         ' branch.
-                                        If vWeek.YobiON = 5 Then
+                                        If vWeek.YobiON = YobiFri Then
                                             vWeekT = New T_WeekT(0, Circuit, 0, vWeek.Repeat, vWeek.ChimeNO, 0, 0, vWeek.TimeONH, vWeek.TimeONM, vWeek.TimeONS, vWeek.TimeOFFH, vWeek.TimeOFFM)
                                             T_WeekTTable.Add(vWeekT)
                                             vRow = 1
                                         End If
                                     Else
-                                        If vWeek.YobiON = 6 Then
+                                        If vWeek.YobiON = YobiSat Then
                                             vWeekTT = New T_WeekT(0, Circuit, 0, vWeek.Repeat, vWeek.ChimeNO, 0, 0, vWeek.TimeONH, vWeek.TimeONM, vWeek.TimeONS, vWeek.TimeOFFH, vWeek.TimeOFFM)
                                             T_WeekTTable.Add(vWeekTT)
                                             vRow = 0
@@ -464,7 +464,7 @@ ERROR_EXIT:
                                     ' ONの曜日がOFFの曜日の一日前（金曜に対し土曜等の場合）で、
                                     ' 且つON曜日と行番号が一致した時(土日祝時に土曜データの取込時１週間分)
                                     '****************************************************************
-                                    If Yobi = 7 And vWeek.YobiON = 5 Then
+                                    If Yobi = YobiAll And vWeek.YobiON = YobiFri Then
                                         '****************************************************************
                                         ' OFF曜日の一日前の曜日が金曜日で且つ全曜日の時
                                         '****************************************************************
@@ -479,13 +479,13 @@ ERROR_EXIT:
                                     '***************************************************************************************************************
                                     'OFF曜日が０で且つONと行番号が一致した時(土日祝時に全曜日日曜用の対応(土曜⇒日曜の１分データの作成処理))
                                     '***************************************************************************************************************
-                                ElseIf vWeek.YobiOFF = 0 And
+                                ElseIf vWeek.YobiOFF = YobiSun And
                                     vWeek.YobiON = vRow Then
                                     ' Saturday entries ending on Sunday have YobiOFF 0, so they
                                     ' fail the previous test (6 is not 0 - 1) and are handled
                                     ' here. Only Yobi 8 closes a run on them, because the Yobi 7
                                     ' query has no Saturday records.
-                                    If Yobi = 8 And vWeek.YobiON = 6 Then
+                                    If Yobi = YobiAllWeek And vWeek.YobiON = YobiSat Then
                                         '****************************************************************
                                         ' OFF曜日が日曜日で且つONが土曜日の時(全曜日日曜用の対応(土曜⇒日曜の１分データの作成処理))
                                         '****************************************************************
@@ -495,7 +495,7 @@ ERROR_EXIT:
                                     End If
                                 Else
                                     ' No branch matched the run day, so the run restarts.
-                                    If Yobi = 7 Then
+                                    If Yobi = YobiAll Then
                                         vRow = 1 ' +ONを異なる
                                     Else
                                         vRow = 0 ' +ONを異なる
@@ -503,7 +503,7 @@ ERROR_EXIT:
                                 End If
                             End If
                         Else
-                            If Yobi = 7 Then
+                            If Yobi = YobiAll Then
                                 vRow = 1 ' +ONを異なる
                             Else
                                 vRow = 0 ' +ONを異なる
@@ -578,7 +578,7 @@ ERROR_EXIT:
             '********************************************************************
             ' 通常日の場合
             '********************************************************************
-            If Yobi = 7 Or Yobi = 8 Then
+            If Yobi = YobiAll Or Yobi = YobiAllWeek Then
                 ' 7 and 8 select the merged views. Exceptions thrown in
                 ' RefreshFormWeekData_NormalDay are caught by this Try.
                 RefreshFormWeekData_NormalDay(Circuit, Yobi)
@@ -724,7 +724,7 @@ ERROR_EXIT:
                         Form_Week.dgvList.Columns("ChimeNO").Visible = False
                         ' Rows for 7 and 8 are merged over several days, so their day columns are
                         ' hidden.
-                        If Yobi = 7 Or Yobi = 8 Then
+                        If Yobi = YobiAll Or Yobi = YobiAllWeek Then
                             Form_Week.dgvList.Columns("開始曜日").Visible = False
                             Form_Week.dgvList.Columns("終了曜日").Visible = False
                         Else
@@ -750,7 +750,7 @@ ERROR_EXIT:
                         Form_Week.dgvList.Columns("SpecialNO").Visible = False
                         Form_Week.dgvList.Columns("Repeat").Visible = True
                         Form_Week.dgvList.Columns("ChimeNO").Visible = False
-                        If Yobi = 7 Or Yobi = 8 Then
+                        If Yobi = YobiAll Or Yobi = YobiAllWeek Then
                             Form_Week.dgvList.Columns("開始曜日").Visible = False
                             Form_Week.dgvList.Columns("終了曜日").Visible = False
                         Else
@@ -981,7 +981,7 @@ ERROR_EXIT:
             '****************************************************************
             Dim querySun = (From w As WeekRecord
                          In T_WeekTable
-                         Where w.CircuitNO = CircuitNO And w.YobiON = 0 And w.SpecialNO = 0
+                         Where w.CircuitNO = CircuitNO And w.YobiON = YobiSun And w.SpecialNO = 0
                          Order By w.YobiON, w.TimeONH, w.TimeONM, w.TimeONS, w.TimeOFFH, w.TimeOFFM
                          Select w).ToArray
             '****************************************************************
@@ -989,7 +989,7 @@ ERROR_EXIT:
             '****************************************************************
             Dim queryMon = (From w As WeekRecord
                          In T_WeekTable
-                         Where w.CircuitNO = CircuitNO And w.YobiON = 1 And w.SpecialNO = 0
+                         Where w.CircuitNO = CircuitNO And w.YobiON = YobiMon And w.SpecialNO = 0
                          Order By w.YobiON, w.TimeONH, w.TimeONM, w.TimeONS, w.TimeOFFH, w.TimeOFFM
                          Select w).ToArray
             '****************************************************************
@@ -997,7 +997,7 @@ ERROR_EXIT:
             '****************************************************************
             Dim queryTue = (From w As WeekRecord
                          In T_WeekTable
-                         Where w.CircuitNO = CircuitNO And w.YobiON = 2 And w.SpecialNO = 0
+                         Where w.CircuitNO = CircuitNO And w.YobiON = YobiTue And w.SpecialNO = 0
                          Order By w.YobiON, w.TimeONH, w.TimeONM, w.TimeONS, w.TimeOFFH, w.TimeOFFM
                          Select w).ToArray
             '****************************************************************
@@ -1005,7 +1005,7 @@ ERROR_EXIT:
             '****************************************************************
             Dim queryWed = (From w As WeekRecord
                          In T_WeekTable
-                         Where w.CircuitNO = CircuitNO And w.YobiON = 3 And w.SpecialNO = 0
+                         Where w.CircuitNO = CircuitNO And w.YobiON = YobiWed And w.SpecialNO = 0
                          Order By w.YobiON, w.TimeONH, w.TimeONM, w.TimeONS, w.TimeOFFH, w.TimeOFFM
                          Select w).ToArray
             '****************************************************************
@@ -1013,7 +1013,7 @@ ERROR_EXIT:
             '****************************************************************
             Dim queryThu = (From w As WeekRecord
                          In T_WeekTable
-                         Where w.CircuitNO = CircuitNO And w.YobiON = 4 And w.SpecialNO = 0
+                         Where w.CircuitNO = CircuitNO And w.YobiON = YobiThu And w.SpecialNO = 0
                          Order By w.YobiON, w.TimeONH, w.TimeONM, w.TimeONS, w.TimeOFFH, w.TimeOFFM
                          Select w).ToArray
             '****************************************************************
@@ -1021,7 +1021,7 @@ ERROR_EXIT:
             '****************************************************************
             Dim queryFri = (From w As WeekRecord
                          In T_WeekTable
-                         Where w.CircuitNO = CircuitNO And w.YobiON = 5 And w.SpecialNO = 0
+                         Where w.CircuitNO = CircuitNO And w.YobiON = YobiFri And w.SpecialNO = 0
                          Order By w.YobiON, w.TimeONH, w.TimeONM, w.TimeONS, w.TimeOFFH, w.TimeOFFM
                          Select w).ToArray
             '****************************************************************
@@ -1029,7 +1029,7 @@ ERROR_EXIT:
             '****************************************************************
             Dim querySat = (From w As WeekRecord
                          In T_WeekTable
-                         Where w.CircuitNO = CircuitNO And w.YobiON = 6 And w.SpecialNO = 0
+                         Where w.CircuitNO = CircuitNO And w.YobiON = YobiSat And w.SpecialNO = 0
                          Order By w.YobiON, w.TimeONH, w.TimeONM, w.TimeONS, w.TimeOFFH, w.TimeOFFM
                          Select w).ToArray
 
