@@ -308,33 +308,33 @@ PROC_ERR:
         ' parse the records. Returns without changes when verification fails.
         On Error GoTo PROC_ERR
 
-        Dim Str1 As String
-        Dim Str2 As String
+        Dim strLine As String
+        Dim strCheckSum As String
 
-        Dim lngField As Short
+        Dim intLineCount As Short
         Dim i As Short
         Dim j As Integer
-        Dim Point1 As Short
-        Dim Point2 As Short
-        Dim Point3 As Short
-        Dim intCheck As Boolean
+        Dim intWeekCount As Short
+        Dim intYearCount As Short
+        Dim intYearECount As Short
+        Dim blnOverMax As Boolean
         Dim blnCheckSum As Boolean
 
         FileOpen(1, OpenFileName, OpenMode.Input)
 
-        Str2 = "00000000"
+        strCheckSum = "00000000"
         Me.Cursor = Cursors.WaitCursor
 
         Do While Not EOF(1)
-            Str1 = LineInput(1)
+            strLine = LineInput(1)
 
-            If Microsoft.VisualBasic.Left(Str1, 1) = "*" Then
+            If Microsoft.VisualBasic.Left(strLine, 1) = "*" Then
                 ' A "*" line carries the two checksum characters for every non-"*" line before it,
                 ' CR and LF included. It is compared against the running value and then skipped,
                 ' so it never enters the checksum itself. Save_File writes exactly one, as the
                 ' last line, and a file without one is refused. A file with no data lines must
                 ' carry the checksum of the initial "00000000".
-                If Mid(Str1, 2, 1) & Mid(Str1, 3, 1) <> Rbinary4(Microsoft.VisualBasic.Left(Str2, 4)) & Rbinary4(Microsoft.VisualBasic.Right(Str2, 4)) Then
+                If Mid(strLine, 2, 1) & Mid(strLine, 3, 1) <> Rbinary4(Microsoft.VisualBasic.Left(strCheckSum, 4)) & Rbinary4(Microsoft.VisualBasic.Right(strCheckSum, 4)) Then
                     Me.Cursor = Cursors.Default
                     MsgBox("データが不正です。読み込みできません。", MsgBoxStyle.Critical, "ファイルを開く")
                     FileClose(1)
@@ -344,31 +344,31 @@ PROC_ERR:
                 Continue Do
             End If
 
-            If Not CheckInputFileData(Str1) Then
+            If Not CheckInputFileData(strLine) Then
                 Me.Cursor = Cursors.Default
                 MsgBox("データが不正です。読み込みできません。", MsgBoxStyle.Critical, "ファイルを開く")
                 FileClose(1)
                 GoTo EXIT_PROC
             End If
 
-            For i = 1 To Len(Str1)
-                ' Only the very first character of the file seeds Str2; every later character,
-                ' including those of later lines, is XORed in. Save_File does the same through its
-                ' shared j counter, and both sides must keep this rule or no saved file will
-                ' verify.
-                If lngField = 0 And i = 1 Then
-                    Str2 = CBinary(Microsoft.VisualBasic.Left(Str1, 1))
+            For i = 1 To Len(strLine)
+                ' Only the very first character of the file seeds strCheckSum; every later
+                ' character, including those of later lines, is XORed in. Save_File does the same
+                ' through its shared j counter, and both sides must keep this rule or no saved file
+                ' will verify.
+                If intLineCount = 0 And i = 1 Then
+                    strCheckSum = CBinary(Microsoft.VisualBasic.Left(strLine, 1))
                 Else
-                    Str2 = CalcXor(CBinary(Mid(Str1, i, 1)), Str2)
+                    strCheckSum = CalcXor(CBinary(Mid(strLine, i, 1)), strCheckSum)
                 End If
             Next i
 
             ' LineInput drops the line break, but Save_File folds CR and LF of every record into
             ' the checksum, so they are added back here in the same order.
-            Str2 = CalcXor(CBinary(Chr(13)), Str2)  '0D
-            Str2 = CalcXor(CBinary(Chr(10)), Str2)  '0A
+            strCheckSum = CalcXor(CBinary(Chr(13)), strCheckSum)  '0D
+            strCheckSum = CalcXor(CBinary(Chr(10)), strCheckSum)  '0A
 
-            lngField = lngField + 1
+            intLineCount = intLineCount + 1
 
         Loop
         FileClose(1)
@@ -378,34 +378,34 @@ PROC_ERR:
             GoTo EXIT_PROC
         End If
 
-        intCheck = False
+        blnOverMax = False
         ' The tables are cleared only after the whole file has passed the checksum and
         ' CheckInputFileData. A rejected file leaves the data already in memory untouched.
         Call Initial_Table()
         FileOpen(1, OpenFileName, OpenMode.Input)
-        lngField = 0
-        Point1 = 0
-        Point2 = 0
-        Point3 = 0
+        intLineCount = 0
+        intWeekCount = 0
+        intYearCount = 0
+        intYearECount = 0
 
         Do While Not EOF(1)
-            Str1 = LineInput(1)
+            strLine = LineInput(1)
 
             '回路データ
-            If Microsoft.VisualBasic.Left(Str1, 1) <> "*" Then
+            If Microsoft.VisualBasic.Left(strLine, 1) <> "*" Then
                 ' Every record line, of any type, rewrites its circuit's pulse time and program.
                 ' For each circuit the last line in the file wins, and blank columns keep the
                 ' current value.
                 For j = 0 To T_SettingTable.Count - 1
-                    If CByte(Mid(Str1, ProgCircuit, 1)) = T_SettingTable.Item(j).CircuitNO Then
+                    If CByte(Mid(strLine, ProgCircuit, 1)) = T_SettingTable.Item(j).CircuitNO Then
                         'パルス時間
-                        If Mid(Str1, ProgPulse, 2) <> "  " Then
-                            T_SettingTable.Item(j).PulseTime = CInt(Mid(Str1, ProgPulse, 2))
+                        If Mid(strLine, ProgPulse, 2) <> "  " Then
+                            T_SettingTable.Item(j).PulseTime = CInt(Mid(strLine, ProgPulse, 2))
                             CircuitMode(T_SettingTable.Item(j).CircuitNO).Time = CShort(T_SettingTable.Item(j).PulseTime)  '40825
                         End If
                         'プログラム
-                        If Mid(Str1, ProgMode, 1) <> " " Then
-                            T_SettingTable.Item(j).Program = CInt(Mid(Str1, ProgMode, 1))
+                        If Mid(strLine, ProgMode, 1) <> " " Then
+                            T_SettingTable.Item(j).Program = CInt(Mid(strLine, ProgMode, 1))
                             CircuitMode(T_SettingTable.Item(j).CircuitNO).Mode = CShort(T_SettingTable.Item(j).Program)  '40825
                         End If
                     End If
@@ -413,78 +413,78 @@ PROC_ERR:
             End If
 
             '週間データ
-            If Microsoft.VisualBasic.Left(Str1, 1) = "1" Then
-                ' Weekly and special records share one table and one counter, Point1, so the limit
-                ' of 900 below covers both together.
-                Point1 = Point1 + 1
+            If Microsoft.VisualBasic.Left(strLine, 1) = "1" Then
+                ' Weekly and special records share one table and one counter, intWeekCount, so the
+                ' limit of 900 below covers both together.
+                intWeekCount = intWeekCount + 1
 
                 Dim WeekData As New WeekRecord()
                 With WeekData
-                    .ID = Point1
-                    .CircuitNO = CInt(Mid(Str1, ProgCircuit, 1))
+                    .ID = intWeekCount
+                    .CircuitNO = CInt(Mid(strLine, ProgCircuit, 1))
                     .SpecialNO = 0
-                    .Repeat = CInt(IIf(Mid(Str1, ProgRepeat, 2) = "  ", 0, Mid(Str1, ProgRepeat, 2)))
-                    .ChimeNO = CInt(IIf(Mid(Str1, ProgChime, 1) = " ", 0, Mid(Str1, ProgChime, 1)))  '040117
-                    .YobiON = CInt(IIf(Mid(Str1, ProgYobiON, 1) = " ", 0, Mid(Str1, ProgYobiON, 1)))
-                    .YobiOFF = CInt(IIf(Mid(Str1, ProgYobiOFF, 1) = " ", 0, Mid(Str1, ProgYobiOFF, 1)))
-                    .TimeONH = CInt(IIf(Mid(Str1, ProgTimeON, 2) = "  ", 0, Mid(Str1, ProgTimeON, 2)))  '時 '50331
-                    .TimeONM = CInt(IIf(Mid(Str1, ProgTimeON + 2, 2) = "  ", 0, Mid(Str1, ProgTimeON + 2, 2)))  '分
-                    .TimeONS = CInt(IIf(Mid(Str1, ProgTimeON + 4, 2) = "  ", 0, Mid(Str1, ProgTimeON + 4, 2)))  '秒
-                    .TimeOFFH = CInt(IIf(Mid(Str1, ProgTimeOFF, 2) = "  ", 0, Mid(Str1, ProgTimeOFF, 2)))  '時
-                    .TimeOFFM = CInt(IIf(Mid(Str1, ProgTimeOFF + 2, 2) = "  ", 0, Mid(Str1, ProgTimeOFF + 2, 2)))  '分
+                    .Repeat = CInt(IIf(Mid(strLine, ProgRepeat, 2) = "  ", 0, Mid(strLine, ProgRepeat, 2)))
+                    .ChimeNO = CInt(IIf(Mid(strLine, ProgChime, 1) = " ", 0, Mid(strLine, ProgChime, 1)))  '040117
+                    .YobiON = CInt(IIf(Mid(strLine, ProgYobiON, 1) = " ", 0, Mid(strLine, ProgYobiON, 1)))
+                    .YobiOFF = CInt(IIf(Mid(strLine, ProgYobiOFF, 1) = " ", 0, Mid(strLine, ProgYobiOFF, 1)))
+                    .TimeONH = CInt(IIf(Mid(strLine, ProgTimeON, 2) = "  ", 0, Mid(strLine, ProgTimeON, 2)))  '時 '50331
+                    .TimeONM = CInt(IIf(Mid(strLine, ProgTimeON + 2, 2) = "  ", 0, Mid(strLine, ProgTimeON + 2, 2)))  '分
+                    .TimeONS = CInt(IIf(Mid(strLine, ProgTimeON + 4, 2) = "  ", 0, Mid(strLine, ProgTimeON + 4, 2)))  '秒
+                    .TimeOFFH = CInt(IIf(Mid(strLine, ProgTimeOFF, 2) = "  ", 0, Mid(strLine, ProgTimeOFF, 2)))  '時
+                    .TimeOFFM = CInt(IIf(Mid(strLine, ProgTimeOFF + 2, 2) = "  ", 0, Mid(strLine, ProgTimeOFF + 2, 2)))  '分
                 End With
                 T_WeekTable.Add(WeekData)
 
                 '年間データ
-            ElseIf Microsoft.VisualBasic.Left(Str1, 1) = "2" Then
-                Point1 = Point1 + 1
+            ElseIf Microsoft.VisualBasic.Left(strLine, 1) = "2" Then
+                intWeekCount = intWeekCount + 1
 
                 Dim WeekData As New WeekRecord()
                 With WeekData
-                    .ID = Point1
-                    .CircuitNO = CInt(Mid(Str1, ProgCircuit, 1))
-                    .SpecialNO = CInt(Mid(Str1, ProgSpecial, 2))
-                    .Repeat = CInt(IIf(Mid(Str1, ProgRepeat, 2) = "  ", 0, Mid(Str1, ProgRepeat, 2)))
-                    .ChimeNO = CInt(IIf(Mid(Str1, ProgChime, 1) = " ", 0, Mid(Str1, ProgChime, 1)))
-                    .YobiON = CInt(IIf(Mid(Str1, ProgYobiON, 1) = " ", 0, Mid(Str1, ProgYobiON, 1)))
-                    .YobiOFF = CInt(IIf(Mid(Str1, ProgYobiOFF, 1) = " ", 0, Mid(Str1, ProgYobiOFF, 1)))
-                    .TimeONH = CInt(IIf(Mid(Str1, ProgTimeON, 2) = "  ", 0, Mid(Str1, ProgTimeON, 2)))  '時
-                    .TimeONM = CInt(IIf(Mid(Str1, ProgTimeON + 2, 2) = "  ", 0, Mid(Str1, ProgTimeON + 2, 2)))  '分
-                    .TimeONS = CInt(IIf(Mid(Str1, ProgTimeON + 4, 2) = "  ", 0, Mid(Str1, ProgTimeON + 4, 2)))  '秒
-                    .TimeOFFH = CInt(IIf(Mid(Str1, ProgTimeOFF, 2) = "  ", 0, Mid(Str1, ProgTimeOFF, 2)))  '時
-                    .TimeOFFM = CInt(IIf(Mid(Str1, ProgTimeOFF + 2, 2) = "  ", 0, Mid(Str1, ProgTimeOFF + 2, 2)))  '分
+                    .ID = intWeekCount
+                    .CircuitNO = CInt(Mid(strLine, ProgCircuit, 1))
+                    .SpecialNO = CInt(Mid(strLine, ProgSpecial, 2))
+                    .Repeat = CInt(IIf(Mid(strLine, ProgRepeat, 2) = "  ", 0, Mid(strLine, ProgRepeat, 2)))
+                    .ChimeNO = CInt(IIf(Mid(strLine, ProgChime, 1) = " ", 0, Mid(strLine, ProgChime, 1)))
+                    .YobiON = CInt(IIf(Mid(strLine, ProgYobiON, 1) = " ", 0, Mid(strLine, ProgYobiON, 1)))
+                    .YobiOFF = CInt(IIf(Mid(strLine, ProgYobiOFF, 1) = " ", 0, Mid(strLine, ProgYobiOFF, 1)))
+                    .TimeONH = CInt(IIf(Mid(strLine, ProgTimeON, 2) = "  ", 0, Mid(strLine, ProgTimeON, 2)))  '時
+                    .TimeONM = CInt(IIf(Mid(strLine, ProgTimeON + 2, 2) = "  ", 0, Mid(strLine, ProgTimeON + 2, 2)))  '分
+                    .TimeONS = CInt(IIf(Mid(strLine, ProgTimeON + 4, 2) = "  ", 0, Mid(strLine, ProgTimeON + 4, 2)))  '秒
+                    .TimeOFFH = CInt(IIf(Mid(strLine, ProgTimeOFF, 2) = "  ", 0, Mid(strLine, ProgTimeOFF, 2)))  '時
+                    .TimeOFFM = CInt(IIf(Mid(strLine, ProgTimeOFF + 2, 2) = "  ", 0, Mid(strLine, ProgTimeOFF + 2, 2)))  '分
                 End With
                 T_WeekTable.Add(WeekData)
 
                 '年月日付きプログラムデータ
-            ElseIf Microsoft.VisualBasic.Left(Str1, 1) = "3" And Mid(Str1, ProgCalender, 2) <> "  " Then
-                ' Point2 counts only dated yearly entries. Undated entries, counted by Point3,
-                ' have no limit here.
-                Point2 = Point2 + 1
+            ElseIf Microsoft.VisualBasic.Left(strLine, 1) = "3" And Mid(strLine, ProgCalender, 2) <> "  " Then
+                ' intYearCount counts only dated yearly entries. Undated entries, counted by
+                ' intYearECount, have no limit here.
+                intYearCount = intYearCount + 1
 
                 Dim YearData As New T_Year()
                 With YearData
-                    .ID = Point2
-                    .CircuitNO = CInt(Mid(Str1, ProgCircuit, 1))
-                    .Year = CInt(Mid(Str1, ProgCalender, 2))
-                    .Month = CInt(Mid(Str1, ProgCalender + 2, 2))
-                    .Day = CInt(Mid(Str1, ProgCalender + 4, 2))
-                    .SpecialNO = CInt(IIf(Mid(Str1, ProgSpecial, 2) = "  ", 0, Mid(Str1, ProgSpecial, 2)))
+                    .ID = intYearCount
+                    .CircuitNO = CInt(Mid(strLine, ProgCircuit, 1))
+                    .Year = CInt(Mid(strLine, ProgCalender, 2))
+                    .Month = CInt(Mid(strLine, ProgCalender + 2, 2))
+                    .Day = CInt(Mid(strLine, ProgCalender + 4, 2))
+                    .SpecialNO = CInt(IIf(Mid(strLine, ProgSpecial, 2) = "  ", 0, Mid(strLine, ProgSpecial, 2)))
                 End With
                 T_YearTable.Add(YearData)
 
                 '年月日無しプログラムデータ
-            ElseIf Microsoft.VisualBasic.Left(Str1, 1) = "3" And Mid(Str1, ProgCalender, 2) = "  " Then
+            ElseIf Microsoft.VisualBasic.Left(strLine, 1) = "3" And Mid(strLine, ProgCalender, 2) = "  " Then
 
-                Point3 = Point3 + 1
+                intYearECount = intYearECount + 1
 
                 Dim YearEData As New T_YearE()
                 With YearEData
-                    .ID = Point3
-                    .CircuitNO = CInt(Mid(Str1, ProgCircuit, 1))
-                    .Month = CInt(Mid(Str1, ProgCalender + 2, 2))
-                    .Day = CInt(Mid(Str1, ProgCalender + 4, 2))
-                    .SpecialNO = CInt(IIf(Mid(Str1, ProgSpecial, 2) = "  ", 0, Mid(Str1, ProgSpecial, 2)))
+                    .ID = intYearECount
+                    .CircuitNO = CInt(Mid(strLine, ProgCircuit, 1))
+                    .Month = CInt(Mid(strLine, ProgCalender + 2, 2))
+                    .Day = CInt(Mid(strLine, ProgCalender + 4, 2))
+                    .SpecialNO = CInt(IIf(Mid(strLine, ProgSpecial, 2) = "  ", 0, Mid(strLine, ProgSpecial, 2)))
                 End With
                 T_YearETable.Add(YearEData)
 
@@ -493,11 +493,11 @@ PROC_ERR:
             ' The check runs after each line, so the 901st shared record or the 501st dated entry
             ' triggers it. Everything read so far is then cleared, per-circuit settings included,
             ' and the file stamp is left empty.
-            If Point1 > WeekMax Or Point2 > YearMax Then
+            If intWeekCount > WeekMax Or intYearCount > YearMax Then
                 MsgBox("設定可能プログラム数を超えたため、読み込みできませんでした。" & vbCrLf & _
                         "本体のバージョンが新しいため、本ソフトウェアのバージョンアップが必要です。" & vbCrLf & _
                         "最新プログラムは弊社ホームページより入手できます。", MsgBoxStyle.Information, "お知らせ")
-                intCheck = True
+                blnOverMax = True
                 Call Initial_Table()
                 Exit Do
             End If
@@ -508,7 +508,7 @@ PROC_ERR:
         FileClose(1)
         Me.Cursor = Cursors.Default
 
-        If Not intCheck Then
+        If Not blnOverMax Then
             ' A non-empty Label_FileTimeStamp is how optFileEdit_New_CheckedChanged knows a file
             ' is loaded. The leading space keeps it non-empty even in odd cases.
             Label_FileTimeStamp.Text = " " & FileDateTime(OpenFileName).ToString("yyyy/MM/dd HH:mm.ss")
@@ -531,7 +531,7 @@ PROC_ERR:
     '-------------------------------------------------------------------------------
     Private Sub Save_File(ByVal OutputFileName As String)
 
-        ' Builds the whole file in ReadData and writes it with one FilePut at the end. Records are
+        ' Builds the whole file in WriteData and writes it with one FilePut at the end. Records are
         ' written in this order: weekly and special entries, dated yearly entries, undated yearly
         ' entries, and finally the "*" checksum line.
         On Error GoTo PROC_ERR
@@ -539,8 +539,8 @@ PROC_ERR:
         Dim i As Integer
         Dim j As Short
         Dim k As Short
-        Dim ReadData As String
-        Dim Str2 As String
+        Dim WriteData As String
+        Dim strCheckSum As String
         Dim fd As Short
 
         fd = FreeFile()
@@ -566,50 +566,50 @@ PROC_ERR:
         Next
 
         '週間プログラム
-        ReadData = ""
-        Str2 = "00000000"
+        WriteData = ""
+        strCheckSum = "00000000"
         ' j counts records across all three loops, not per table. Only the first record written to
-        ' the file starts ReadData and seeds Str2. Resetting it per loop would drop earlier lines
-        ' and break the checksum.
+        ' the file starts WriteData and seeds strCheckSum. Resetting it per loop would drop earlier
+        ' lines and break the checksum.
         j = 0
         For i = 0 To T_WeekTable.Count - 1
             If j = 0 Then
                 '1:週間プログラムID2:年間プログラムID
-                ReadData = IIf(T_WeekTable.Item(i).SpecialNO < 1, "1", "2")
-                Str2 = CBinary(ReadData)
+                WriteData = IIf(T_WeekTable.Item(i).SpecialNO < 1, "1", "2")
+                strCheckSum = CBinary(WriteData)
             Else
-                ReadData = ReadData & IIf(T_WeekTable.Item(i).SpecialNO < 1, "1", "2")
-                Str2 = CalcXor(CBinary(IIf(T_WeekTable.Item(i).SpecialNO < 1, "1", "2")), Str2)
+                WriteData = WriteData & IIf(T_WeekTable.Item(i).SpecialNO < 1, "1", "2")
+                strCheckSum = CalcXor(CBinary(IIf(T_WeekTable.Item(i).SpecialNO < 1, "1", "2")), strCheckSum)
             End If
 
             'プログラムモード
-            ReadData = ReadData & CircuitMode(T_WeekTable.Item(i).CircuitNO).Mode
-            Str2 = CalcXor(CBinary(CircuitMode(T_WeekTable.Item(i).CircuitNO).Mode), Str2)
+            WriteData = WriteData & CircuitMode(T_WeekTable.Item(i).CircuitNO).Mode
+            strCheckSum = CalcXor(CBinary(CircuitMode(T_WeekTable.Item(i).CircuitNO).Mode), strCheckSum)
             '回路番号
-            ReadData = ReadData & T_WeekTable.Item(i).CircuitNO
-            Str2 = CalcXor(CBinary(CStr(T_WeekTable.Item(i).CircuitNO)), Str2)
+            WriteData = WriteData & T_WeekTable.Item(i).CircuitNO
+            strCheckSum = CalcXor(CBinary(CStr(T_WeekTable.Item(i).CircuitNO)), strCheckSum)
 
             '日付
             If T_WeekTable.Item(i).SpecialNO = 0 Then
-                ReadData = ReadData & "  "
-                Str2 = CalcXor(CBinary(" "), Str2)
-                Str2 = CalcXor(CBinary(" "), Str2)
+                WriteData = WriteData & "  "
+                strCheckSum = CalcXor(CBinary(" "), strCheckSum)
+                strCheckSum = CalcXor(CBinary(" "), strCheckSum)
             Else
                 ' Right-aligned with a space: 5 is written as " 5". The ON and OFF hours use the
                 ' same format, while minutes and seconds are zero-padded, so 8:30:00 is written as
                 ' " 83000".
-                ReadData = ReadData & String.Format("{0,2}", T_WeekTable.Item(i).SpecialNO)
-                Str2 = CalcXor(CBinary(Microsoft.VisualBasic.Left(String.Format("{0,2}", T_WeekTable.Item(i).SpecialNO), 1)), Str2)
-                Str2 = CalcXor(CBinary(Microsoft.VisualBasic.Right(String.Format("{0,2}", T_WeekTable.Item(i).SpecialNO), 1)), Str2)
+                WriteData = WriteData & String.Format("{0,2}", T_WeekTable.Item(i).SpecialNO)
+                strCheckSum = CalcXor(CBinary(Microsoft.VisualBasic.Left(String.Format("{0,2}", T_WeekTable.Item(i).SpecialNO), 1)), strCheckSum)
+                strCheckSum = CalcXor(CBinary(Microsoft.VisualBasic.Right(String.Format("{0,2}", T_WeekTable.Item(i).SpecialNO), 1)), strCheckSum)
             End If
 
             '予備信号ON
             If T_WeekTable.Item(i).SpecialNO = 0 Then
-                ReadData = ReadData & T_WeekTable.Item(i).YobiON
-                Str2 = CalcXor(CBinary(T_WeekTable.Item(i).YobiON), Str2)
+                WriteData = WriteData & T_WeekTable.Item(i).YobiON
+                strCheckSum = CalcXor(CBinary(T_WeekTable.Item(i).YobiON), strCheckSum)
             Else
-                ReadData = ReadData & " "
-                Str2 = CalcXor(CBinary(" "), Str2)
+                WriteData = WriteData & " "
+                strCheckSum = CalcXor(CBinary(" "), strCheckSum)
             End If
 
             '予備信号OFF
@@ -617,95 +617,95 @@ PROC_ERR:
                 ' The yobi OFF signal, the OFF time and the OFF seconds are written only for modes
                 ' 3 and 4. Other modes write blanks, which Load_File reads back as 0.
                 If CircuitMode(T_WeekTable.Item(i).CircuitNO).Mode = enumMode.Timer Or CircuitMode(T_WeekTable.Item(i).CircuitNO).Mode = enumMode.Repeat Then
-                    ReadData = ReadData & T_WeekTable.Item(i).YobiOFF
-                    Str2 = CalcXor(CBinary(T_WeekTable.Item(i).YobiOFF), Str2)
+                    WriteData = WriteData & T_WeekTable.Item(i).YobiOFF
+                    strCheckSum = CalcXor(CBinary(T_WeekTable.Item(i).YobiOFF), strCheckSum)
                 Else
-                    ReadData = ReadData & " "
-                    Str2 = CalcXor(CBinary(" "), Str2)
+                    WriteData = WriteData & " "
+                    strCheckSum = CalcXor(CBinary(" "), strCheckSum)
                 End If
             Else
-                ReadData = ReadData & " "
-                Str2 = CalcXor(CBinary(" "), Str2)
+                WriteData = WriteData & " "
+                strCheckSum = CalcXor(CBinary(" "), strCheckSum)
             End If
 
             'ﾊﾟﾙｽ幅回数
             If CircuitMode(T_WeekTable.Item(i).CircuitNO).Mode = enumMode.Repeat Then
-                ReadData = ReadData & Format(T_WeekTable.Item(i).Repeat, "00")
-                Str2 = CalcXor(CBinary(Microsoft.VisualBasic.Left(Format(T_WeekTable.Item(i).Repeat, "00"), 1)), Str2)
-                Str2 = CalcXor(CBinary(Microsoft.VisualBasic.Right(Format(T_WeekTable.Item(i).Repeat, "00"), 1)), Str2)
+                WriteData = WriteData & Format(T_WeekTable.Item(i).Repeat, "00")
+                strCheckSum = CalcXor(CBinary(Microsoft.VisualBasic.Left(Format(T_WeekTable.Item(i).Repeat, "00"), 1)), strCheckSum)
+                strCheckSum = CalcXor(CBinary(Microsoft.VisualBasic.Right(Format(T_WeekTable.Item(i).Repeat, "00"), 1)), strCheckSum)
             Else
-                ReadData = ReadData & "  "
-                Str2 = CalcXor(CBinary(" "), Str2)
-                Str2 = CalcXor(CBinary(" "), Str2)
+                WriteData = WriteData & "  "
+                strCheckSum = CalcXor(CBinary(" "), strCheckSum)
+                strCheckSum = CalcXor(CBinary(" "), strCheckSum)
             End If
 
             'ﾊﾟﾙｽ幅時間
-            ReadData = ReadData & Format(CircuitMode(T_WeekTable.Item(i).CircuitNO).Time, "00")
-            Str2 = CalcXor(CBinary(Microsoft.VisualBasic.Left(Format(CircuitMode(T_WeekTable.Item(i).CircuitNO).Time, "00"), 1)), Str2)
-            Str2 = CalcXor(CBinary(Microsoft.VisualBasic.Right(Format(CircuitMode(T_WeekTable.Item(i).CircuitNO).Time, "00"), 1)), Str2)
+            WriteData = WriteData & Format(CircuitMode(T_WeekTable.Item(i).CircuitNO).Time, "00")
+            strCheckSum = CalcXor(CBinary(Microsoft.VisualBasic.Left(Format(CircuitMode(T_WeekTable.Item(i).CircuitNO).Time, "00"), 1)), strCheckSum)
+            strCheckSum = CalcXor(CBinary(Microsoft.VisualBasic.Right(Format(CircuitMode(T_WeekTable.Item(i).CircuitNO).Time, "00"), 1)), strCheckSum)
 
             'チャイム040117
             If T_WeekTable.Item(i).ChimeNO = 0 Then
-                ReadData = ReadData & " "
-                Str2 = CalcXor(CBinary(" "), Str2)
+                WriteData = WriteData & " "
+                strCheckSum = CalcXor(CBinary(" "), strCheckSum)
             Else
-                ReadData = ReadData & T_WeekTable.Item(i).ChimeNO
-                Str2 = CalcXor(CBinary(T_WeekTable.Item(i).ChimeNO), Str2)
+                WriteData = WriteData & T_WeekTable.Item(i).ChimeNO
+                strCheckSum = CalcXor(CBinary(T_WeekTable.Item(i).ChimeNO), strCheckSum)
             End If
 
             '時刻ON（時）
-            ReadData = ReadData & String.Format("{0,2}", T_WeekTable.Item(i).TimeONH)
-            Str2 = CalcXor(CBinary(Microsoft.VisualBasic.Left(String.Format("{0,2}", T_WeekTable.Item(i).TimeONH), 1)), Str2)
-            Str2 = CalcXor(CBinary(Microsoft.VisualBasic.Right(String.Format("{0,2}", T_WeekTable.Item(i).TimeONH), 1)), Str2)
+            WriteData = WriteData & String.Format("{0,2}", T_WeekTable.Item(i).TimeONH)
+            strCheckSum = CalcXor(CBinary(Microsoft.VisualBasic.Left(String.Format("{0,2}", T_WeekTable.Item(i).TimeONH), 1)), strCheckSum)
+            strCheckSum = CalcXor(CBinary(Microsoft.VisualBasic.Right(String.Format("{0,2}", T_WeekTable.Item(i).TimeONH), 1)), strCheckSum)
             '時刻ON（分）
-            ReadData = ReadData & Format(T_WeekTable.Item(i).TimeONM, "00")
-            Str2 = CalcXor(CBinary(Microsoft.VisualBasic.Left(Format(T_WeekTable.Item(i).TimeONM, "00"), 1)), Str2)
-            Str2 = CalcXor(CBinary(Microsoft.VisualBasic.Right(Format(T_WeekTable.Item(i).TimeONM, "00"), 1)), Str2)
+            WriteData = WriteData & Format(T_WeekTable.Item(i).TimeONM, "00")
+            strCheckSum = CalcXor(CBinary(Microsoft.VisualBasic.Left(Format(T_WeekTable.Item(i).TimeONM, "00"), 1)), strCheckSum)
+            strCheckSum = CalcXor(CBinary(Microsoft.VisualBasic.Right(Format(T_WeekTable.Item(i).TimeONM, "00"), 1)), strCheckSum)
             '時刻ON（秒）
-            ReadData = ReadData & Format(T_WeekTable.Item(i).TimeONS, "00")
-            Str2 = CalcXor(CBinary(Microsoft.VisualBasic.Left(Format(T_WeekTable.Item(i).TimeONS, "00"), 1)), Str2)
-            Str2 = CalcXor(CBinary(Microsoft.VisualBasic.Right(Format(T_WeekTable.Item(i).TimeONS, "00"), 1)), Str2)
+            WriteData = WriteData & Format(T_WeekTable.Item(i).TimeONS, "00")
+            strCheckSum = CalcXor(CBinary(Microsoft.VisualBasic.Left(Format(T_WeekTable.Item(i).TimeONS, "00"), 1)), strCheckSum)
+            strCheckSum = CalcXor(CBinary(Microsoft.VisualBasic.Right(Format(T_WeekTable.Item(i).TimeONS, "00"), 1)), strCheckSum)
 
             '時刻OFF
             If CircuitMode(T_WeekTable.Item(i).CircuitNO).Mode = enumMode.Timer Or CircuitMode(T_WeekTable.Item(i).CircuitNO).Mode = enumMode.Repeat Then
-                ReadData = ReadData & String.Format("{0,2}", T_WeekTable.Item(i).TimeOFFH)
-                Str2 = CalcXor(CBinary(Microsoft.VisualBasic.Left(String.Format("{0,2}", T_WeekTable.Item(i).TimeOFFH), 1)), Str2)
-                Str2 = CalcXor(CBinary(Microsoft.VisualBasic.Right(String.Format("{0,2}", T_WeekTable.Item(i).TimeOFFH), 1)), Str2)
+                WriteData = WriteData & String.Format("{0,2}", T_WeekTable.Item(i).TimeOFFH)
+                strCheckSum = CalcXor(CBinary(Microsoft.VisualBasic.Left(String.Format("{0,2}", T_WeekTable.Item(i).TimeOFFH), 1)), strCheckSum)
+                strCheckSum = CalcXor(CBinary(Microsoft.VisualBasic.Right(String.Format("{0,2}", T_WeekTable.Item(i).TimeOFFH), 1)), strCheckSum)
             Else
-                ReadData = ReadData & "  "
-                Str2 = CalcXor(CBinary(" "), Str2)
-                Str2 = CalcXor(CBinary(" "), Str2)
+                WriteData = WriteData & "  "
+                strCheckSum = CalcXor(CBinary(" "), strCheckSum)
+                strCheckSum = CalcXor(CBinary(" "), strCheckSum)
             End If
 
             If CircuitMode(T_WeekTable.Item(i).CircuitNO).Mode = enumMode.Timer Or CircuitMode(T_WeekTable.Item(i).CircuitNO).Mode = enumMode.Repeat Then
-                ReadData = ReadData & Format(T_WeekTable.Item(i).TimeOFFM, "00")
-                Str2 = CalcXor(CBinary(Microsoft.VisualBasic.Left(Format(T_WeekTable.Item(i).TimeOFFM, "00"), 1)), Str2)
-                Str2 = CalcXor(CBinary(Microsoft.VisualBasic.Right(Format(T_WeekTable.Item(i).TimeOFFM, "00"), 1)), Str2)
+                WriteData = WriteData & Format(T_WeekTable.Item(i).TimeOFFM, "00")
+                strCheckSum = CalcXor(CBinary(Microsoft.VisualBasic.Left(Format(T_WeekTable.Item(i).TimeOFFM, "00"), 1)), strCheckSum)
+                strCheckSum = CalcXor(CBinary(Microsoft.VisualBasic.Right(Format(T_WeekTable.Item(i).TimeOFFM, "00"), 1)), strCheckSum)
             Else
-                ReadData = ReadData & "  "
-                Str2 = CalcXor(CBinary(" "), Str2)
-                Str2 = CalcXor(CBinary(" "), Str2)
+                WriteData = WriteData & "  "
+                strCheckSum = CalcXor(CBinary(" "), strCheckSum)
+                strCheckSum = CalcXor(CBinary(" "), strCheckSum)
             End If
 
             If CircuitMode(T_WeekTable.Item(i).CircuitNO).Mode = enumMode.Timer Or CircuitMode(T_WeekTable.Item(i).CircuitNO).Mode = enumMode.Repeat Then
-                ReadData = ReadData & "00"
-                Str2 = CalcXor(CBinary("0"), Str2)
-                Str2 = CalcXor(CBinary("0"), Str2)  '040117
+                WriteData = WriteData & "00"
+                strCheckSum = CalcXor(CBinary("0"), strCheckSum)
+                strCheckSum = CalcXor(CBinary("0"), strCheckSum)  '040117
             Else
-                ReadData = ReadData & "  "
-                Str2 = CalcXor(CBinary(" "), Str2)
-                Str2 = CalcXor(CBinary(" "), Str2)
+                WriteData = WriteData & "  "
+                strCheckSum = CalcXor(CBinary(" "), strCheckSum)
+                strCheckSum = CalcXor(CBinary(" "), strCheckSum)
             End If
 
             ' Blank calendar columns 25-30 mark a weekly or special record.
-            ReadData = ReadData & "      "
+            WriteData = WriteData & "      "
             For k = 1 To 6
-                Str2 = CalcXor(CBinary(" "), Str2)
+                strCheckSum = CalcXor(CBinary(" "), strCheckSum)
             Next k
 
-            ReadData = ReadData & vbCrLf
-            Str2 = CalcXor(CBinary(Chr(13)), Str2)  '0D
-            Str2 = CalcXor(CBinary(Chr(10)), Str2)  '0A
+            WriteData = WriteData & vbCrLf
+            strCheckSum = CalcXor(CBinary(Chr(13)), strCheckSum)  '0D
+            strCheckSum = CalcXor(CBinary(Chr(10)), strCheckSum)  '0A
             j = j + 1
         Next
 
@@ -713,73 +713,73 @@ PROC_ERR:
         For i = 0 To T_YearTable.Count - 1
 
             If j = 0 Then
-                ReadData = "3"
-                Str2 = CBinary(ReadData)
+                WriteData = "3"
+                strCheckSum = CBinary(WriteData)
             Else
-                ReadData = ReadData & "3"
-                Str2 = CalcXor(CBinary("3"), Str2)
+                WriteData = WriteData & "3"
+                strCheckSum = CalcXor(CBinary("3"), strCheckSum)
             End If
 
             'プログラムモード
-            ReadData = ReadData & CircuitMode(T_YearTable.Item(i).CircuitNO).Mode
-            Str2 = CalcXor(CBinary(CStr(CircuitMode(T_YearTable.Item(i).CircuitNO).Mode)), Str2)
+            WriteData = WriteData & CircuitMode(T_YearTable.Item(i).CircuitNO).Mode
+            strCheckSum = CalcXor(CBinary(CStr(CircuitMode(T_YearTable.Item(i).CircuitNO).Mode)), strCheckSum)
             '回路番号
-            ReadData = ReadData & T_YearTable.Item(i).CircuitNO
-            Str2 = CalcXor(CBinary(CStr(T_YearTable.Item(i).CircuitNO)), Str2)
+            WriteData = WriteData & T_YearTable.Item(i).CircuitNO
+            strCheckSum = CalcXor(CBinary(CStr(T_YearTable.Item(i).CircuitNO)), strCheckSum)
 
             '日付
-            ReadData = ReadData & String.Format("{0,2}", T_YearTable.Item(i).SpecialNO)
-            Str2 = CalcXor(CBinary(Microsoft.VisualBasic.Left(String.Format("{0,2}", T_YearTable.Item(i).SpecialNO), 1)), Str2)
-            Str2 = CalcXor(CBinary(Microsoft.VisualBasic.Right(String.Format("{0,2}", T_YearTable.Item(i).SpecialNO), 1)), Str2)
+            WriteData = WriteData & String.Format("{0,2}", T_YearTable.Item(i).SpecialNO)
+            strCheckSum = CalcXor(CBinary(Microsoft.VisualBasic.Left(String.Format("{0,2}", T_YearTable.Item(i).SpecialNO), 1)), strCheckSum)
+            strCheckSum = CalcXor(CBinary(Microsoft.VisualBasic.Right(String.Format("{0,2}", T_YearTable.Item(i).SpecialNO), 1)), strCheckSum)
 
             '予備信号ON
-            ReadData = ReadData & " "
-            Str2 = CalcXor(CBinary(" "), Str2)
+            WriteData = WriteData & " "
+            strCheckSum = CalcXor(CBinary(" "), strCheckSum)
 
             '予備信号OFF
-            ReadData = ReadData & " "
-            Str2 = CalcXor(CBinary(" "), Str2)
+            WriteData = WriteData & " "
+            strCheckSum = CalcXor(CBinary(" "), strCheckSum)
 
-            ReadData = ReadData & "  "
-            Str2 = CalcXor(CBinary(" "), Str2)
-            Str2 = CalcXor(CBinary(" "), Str2)
+            WriteData = WriteData & "  "
+            strCheckSum = CalcXor(CBinary(" "), strCheckSum)
+            strCheckSum = CalcXor(CBinary(" "), strCheckSum)
 
             '時間
-            ReadData = ReadData & Format(CircuitMode(T_YearTable.Item(i).CircuitNO).Time, "00")
-            Str2 = CalcXor(CBinary(Microsoft.VisualBasic.Left(Format(CircuitMode(T_YearTable.Item(i).CircuitNO).Time, "00"), 1)), Str2)
-            Str2 = CalcXor(CBinary(Microsoft.VisualBasic.Right(Format(CircuitMode(T_YearTable.Item(i).CircuitNO).Time, "00"), 1)), Str2)
+            WriteData = WriteData & Format(CircuitMode(T_YearTable.Item(i).CircuitNO).Time, "00")
+            strCheckSum = CalcXor(CBinary(Microsoft.VisualBasic.Left(Format(CircuitMode(T_YearTable.Item(i).CircuitNO).Time, "00"), 1)), strCheckSum)
+            strCheckSum = CalcXor(CBinary(Microsoft.VisualBasic.Right(Format(CircuitMode(T_YearTable.Item(i).CircuitNO).Time, "00"), 1)), strCheckSum)
 
-            ReadData = ReadData & " "
-            Str2 = CalcXor(CBinary(" "), Str2)
+            WriteData = WriteData & " "
+            strCheckSum = CalcXor(CBinary(" "), strCheckSum)
 
-            ReadData = ReadData & "      " '040117
+            WriteData = WriteData & "      " '040117
             For k = 1 To 6
-                Str2 = CalcXor(CBinary(" "), Str2)
+                strCheckSum = CalcXor(CBinary(" "), strCheckSum)
             Next k
 
-            ReadData = ReadData & "      "
+            WriteData = WriteData & "      "
             For k = 1 To 6
-                Str2 = CalcXor(CBinary(" "), Str2)
+                strCheckSum = CalcXor(CBinary(" "), strCheckSum)
             Next k
 
             '年
-            ReadData = ReadData & Format(T_YearTable.Item(i).Year, "00")
-            Str2 = CalcXor(CBinary(Microsoft.VisualBasic.Left(Format(T_YearTable.Item(i).Year, "00"), 1)), Str2)
-            Str2 = CalcXor(CBinary(Microsoft.VisualBasic.Right(Format(T_YearTable.Item(i).Year, "00"), 1)), Str2)
+            WriteData = WriteData & Format(T_YearTable.Item(i).Year, "00")
+            strCheckSum = CalcXor(CBinary(Microsoft.VisualBasic.Left(Format(T_YearTable.Item(i).Year, "00"), 1)), strCheckSum)
+            strCheckSum = CalcXor(CBinary(Microsoft.VisualBasic.Right(Format(T_YearTable.Item(i).Year, "00"), 1)), strCheckSum)
 
             '月
-            ReadData = ReadData & Format(T_YearTable.Item(i).Month, "00")
-            Str2 = CalcXor(CBinary(Microsoft.VisualBasic.Left(Format(T_YearTable.Item(i).Month, "00"), 1)), Str2)
-            Str2 = CalcXor(CBinary(Microsoft.VisualBasic.Right(Format(T_YearTable.Item(i).Month, "00"), 1)), Str2)
+            WriteData = WriteData & Format(T_YearTable.Item(i).Month, "00")
+            strCheckSum = CalcXor(CBinary(Microsoft.VisualBasic.Left(Format(T_YearTable.Item(i).Month, "00"), 1)), strCheckSum)
+            strCheckSum = CalcXor(CBinary(Microsoft.VisualBasic.Right(Format(T_YearTable.Item(i).Month, "00"), 1)), strCheckSum)
 
             '日
-            ReadData = ReadData & Format(T_YearTable.Item(i).Day, "00")
-            Str2 = CalcXor(CBinary(Microsoft.VisualBasic.Left(Format(T_YearTable.Item(i).Day, "00"), 1)), Str2)
-            Str2 = CalcXor(CBinary(Microsoft.VisualBasic.Right(Format(T_YearTable.Item(i).Day, "00"), 1)), Str2)
+            WriteData = WriteData & Format(T_YearTable.Item(i).Day, "00")
+            strCheckSum = CalcXor(CBinary(Microsoft.VisualBasic.Left(Format(T_YearTable.Item(i).Day, "00"), 1)), strCheckSum)
+            strCheckSum = CalcXor(CBinary(Microsoft.VisualBasic.Right(Format(T_YearTable.Item(i).Day, "00"), 1)), strCheckSum)
 
-            ReadData = ReadData & vbCrLf
-            Str2 = CalcXor(CBinary(Chr(13)), Str2)  '0D
-            Str2 = CalcXor(CBinary(Chr(10)), Str2)  '0A
+            WriteData = WriteData & vbCrLf
+            strCheckSum = CalcXor(CBinary(Chr(13)), strCheckSum)  '0D
+            strCheckSum = CalcXor(CBinary(Chr(10)), strCheckSum)  '0A
             j = j + 1
 
         Next i
@@ -788,85 +788,86 @@ PROC_ERR:
         For i = 0 To T_YearETable.Count - 1
 
             If j = 0 Then
-                ReadData = "3"
-                Str2 = CBinary(ReadData)
+                WriteData = "3"
+                strCheckSum = CBinary(WriteData)
             Else
-                ReadData = ReadData & "3"
-                Str2 = CalcXor(CBinary("3"), Str2)
+                WriteData = WriteData & "3"
+                strCheckSum = CalcXor(CBinary("3"), strCheckSum)
             End If
 
             'プログラムモード
-            ReadData = ReadData & CircuitMode(T_YearETable.Item(i).CircuitNO).Mode
-            Str2 = CalcXor(CBinary(CStr(CircuitMode(T_YearETable.Item(i).CircuitNO).Mode)), Str2)
+            WriteData = WriteData & CircuitMode(T_YearETable.Item(i).CircuitNO).Mode
+            strCheckSum = CalcXor(CBinary(CStr(CircuitMode(T_YearETable.Item(i).CircuitNO).Mode)), strCheckSum)
             '回路番号
-            ReadData = ReadData & T_YearETable.Item(i).CircuitNO
-            Str2 = CalcXor(CBinary(CStr(T_YearETable.Item(i).CircuitNO)), Str2)
+            WriteData = WriteData & T_YearETable.Item(i).CircuitNO
+            strCheckSum = CalcXor(CBinary(CStr(T_YearETable.Item(i).CircuitNO)), strCheckSum)
 
             '日付
-            ReadData = ReadData & String.Format("{0,2}", T_YearETable.Item(i).SpecialNO)
-            Str2 = CalcXor(CBinary(Microsoft.VisualBasic.Left(String.Format("{0,2}", T_YearETable.Item(i).SpecialNO), 1)), Str2)
-            Str2 = CalcXor(CBinary(Microsoft.VisualBasic.Right(String.Format("{0,2}", T_YearETable.Item(i).SpecialNO), 1)), Str2)
+            WriteData = WriteData & String.Format("{0,2}", T_YearETable.Item(i).SpecialNO)
+            strCheckSum = CalcXor(CBinary(Microsoft.VisualBasic.Left(String.Format("{0,2}", T_YearETable.Item(i).SpecialNO), 1)), strCheckSum)
+            strCheckSum = CalcXor(CBinary(Microsoft.VisualBasic.Right(String.Format("{0,2}", T_YearETable.Item(i).SpecialNO), 1)), strCheckSum)
 
             '予備信号ON
-            ReadData = ReadData & " "
-            Str2 = CalcXor(CBinary(" "), Str2)
+            WriteData = WriteData & " "
+            strCheckSum = CalcXor(CBinary(" "), strCheckSum)
 
             '予備信号OFF
-            ReadData = ReadData & " "
-            Str2 = CalcXor(CBinary(" "), Str2)
+            WriteData = WriteData & " "
+            strCheckSum = CalcXor(CBinary(" "), strCheckSum)
 
-            ReadData = ReadData & "  "
-            Str2 = CalcXor(CBinary(" "), Str2)
-            Str2 = CalcXor(CBinary(" "), Str2)
+            WriteData = WriteData & "  "
+            strCheckSum = CalcXor(CBinary(" "), strCheckSum)
+            strCheckSum = CalcXor(CBinary(" "), strCheckSum)
 
             '時間
-            ReadData = ReadData & Format(CircuitMode(T_YearETable.Item(i).CircuitNO).Time, "00")
-            Str2 = CalcXor(CBinary(Microsoft.VisualBasic.Left(Format(CircuitMode(T_YearETable.Item(i).CircuitNO).Time, "00"), 1)), Str2)
-            Str2 = CalcXor(CBinary(Microsoft.VisualBasic.Right(Format(CircuitMode(T_YearETable.Item(i).CircuitNO).Time, "00"), 1)), Str2)
+            WriteData = WriteData & Format(CircuitMode(T_YearETable.Item(i).CircuitNO).Time, "00")
+            strCheckSum = CalcXor(CBinary(Microsoft.VisualBasic.Left(Format(CircuitMode(T_YearETable.Item(i).CircuitNO).Time, "00"), 1)), strCheckSum)
+            strCheckSum = CalcXor(CBinary(Microsoft.VisualBasic.Right(Format(CircuitMode(T_YearETable.Item(i).CircuitNO).Time, "00"), 1)), strCheckSum)
 
-            ReadData = ReadData & " "
-            Str2 = CalcXor(CBinary(" "), Str2)
+            WriteData = WriteData & " "
+            strCheckSum = CalcXor(CBinary(" "), strCheckSum)
 
-            ReadData = ReadData & "      " 'チャイム
+            WriteData = WriteData & "      " 'チャイム
             For k = 1 To 6
-                Str2 = CalcXor(CBinary(" "), Str2)
+                strCheckSum = CalcXor(CBinary(" "), strCheckSum)
             Next k
 
-            ReadData = ReadData & "      "
+            WriteData = WriteData & "      "
             For k = 1 To 6
-                Str2 = CalcXor(CBinary(" "), Str2)
+                strCheckSum = CalcXor(CBinary(" "), strCheckSum)
             Next k
 
             ' Two blanks in the year columns are what Load_File uses to tell an undated entry from
             ' a dated one.
-            ReadData = ReadData & "  "
-            Str2 = CalcXor(CBinary(" "), Str2)
-            Str2 = CalcXor(CBinary(" "), Str2)
+            WriteData = WriteData & "  "
+            strCheckSum = CalcXor(CBinary(" "), strCheckSum)
+            strCheckSum = CalcXor(CBinary(" "), strCheckSum)
 
             '月
-            ReadData = ReadData & Format(T_YearETable.Item(i).Month, "00")
-            Str2 = CalcXor(CBinary(Microsoft.VisualBasic.Left(Format(T_YearETable.Item(i).Month, "00"), 1)), Str2)
-            Str2 = CalcXor(CBinary(Microsoft.VisualBasic.Right(Format(T_YearETable.Item(i).Month, "00"), 1)), Str2)
+            WriteData = WriteData & Format(T_YearETable.Item(i).Month, "00")
+            strCheckSum = CalcXor(CBinary(Microsoft.VisualBasic.Left(Format(T_YearETable.Item(i).Month, "00"), 1)), strCheckSum)
+            strCheckSum = CalcXor(CBinary(Microsoft.VisualBasic.Right(Format(T_YearETable.Item(i).Month, "00"), 1)), strCheckSum)
 
             '日
-            ReadData = ReadData & Format(T_YearETable.Item(i).Day, "00")
-            Str2 = CalcXor(CBinary(Microsoft.VisualBasic.Left(Format(T_YearETable.Item(i).Day, "00"), 1)), Str2)
-            Str2 = CalcXor(CBinary(Microsoft.VisualBasic.Right(Format(T_YearETable.Item(i).Day, "00"), 1)), Str2)
+            WriteData = WriteData & Format(T_YearETable.Item(i).Day, "00")
+            strCheckSum = CalcXor(CBinary(Microsoft.VisualBasic.Left(Format(T_YearETable.Item(i).Day, "00"), 1)), strCheckSum)
+            strCheckSum = CalcXor(CBinary(Microsoft.VisualBasic.Right(Format(T_YearETable.Item(i).Day, "00"), 1)), strCheckSum)
 
-            ReadData = ReadData & vbCrLf
-            Str2 = CalcXor(CBinary(Chr(13)), Str2)  '0D
-            Str2 = CalcXor(CBinary(Chr(10)), Str2)  '0A
+            WriteData = WriteData & vbCrLf
+            strCheckSum = CalcXor(CBinary(Chr(13)), strCheckSum)  '0D
+            strCheckSum = CalcXor(CBinary(Chr(10)), strCheckSum)  '0A
             j = j + 1
 
         Next i
 
         ' The checksum line is not part of the checksum. Its two characters come from the left and
-        ' right four characters of the eight-character Str2, matching the compare in Load_File.
-        ReadData = ReadData & "*"
-        ReadData = ReadData & Rbinary4(Microsoft.VisualBasic.Left(Str2, 4)) & Rbinary4(Microsoft.VisualBasic.Right(Str2, 4))
-        ReadData = ReadData & vbCrLf
+        ' right four characters of the eight-character strCheckSum, matching the compare in
+        ' Load_File.
+        WriteData = WriteData & "*"
+        WriteData = WriteData & Rbinary4(Microsoft.VisualBasic.Left(strCheckSum, 4)) & Rbinary4(Microsoft.VisualBasic.Right(strCheckSum, 4))
+        WriteData = WriteData & vbCrLf
 
-        FilePut(fd, ReadData)
+        FilePut(fd, WriteData)
 
         FileClose(fd)
         Me.Cursor = Cursors.Default
