@@ -281,8 +281,6 @@ PROC_ERR:
     '
     '*********************************************************************
     Private Sub Form_Main_FormClosing(eventSender As System.Object, eventArgs As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
-        Dim Cancel As Boolean = eventArgs.Cancel
-        Dim UnloadMode As System.Windows.Forms.CloseReason = eventArgs.CloseReason
         ' Closing this form always shuts down the whole program, whether through Button_Quit or
         ' the window's close button.
         Me.Visible = False
@@ -299,7 +297,6 @@ PROC_ERR:
         'これを行わないと、メモリの開放が正しく実行されない場合
         'があります。
         End
-        eventArgs.Cancel = Cancel
     End Sub
     '-------------------------------------------------------------------------------
     Private Sub Load_File(ByVal OpenFileName As String)

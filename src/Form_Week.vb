@@ -122,9 +122,7 @@ L1:
         M_Definition.EditYobiON = Combo_Yobi.SelectedIndex          '曜日
 
         '選択している回路のモードで処理を振り分け
-        Dim tmpMode As Short
-        tmpMode = M_Definition.CircuitMode(Combo_Circuit.Text).Mode
-        Select Case tmpMode
+        Select Case M_Definition.CircuitMode(Combo_Circuit.Text).Mode
             Case M_Definition.enumMode.Hozi     '報時モードは開始時刻に秒を加える
                 ' The Edit* values set in this block must equal the stored row exactly, because
                 ' the 平日 and 毎日 branches below match rows on them. If any field differs, the
