@@ -362,49 +362,49 @@ Friend Class Form_EditTime
 		' Built from the boxes on every toggle, so each shift works on the time currently shown,
 		' not on the time first entered.
 		Dim StartTime As New TimeSpan(StartTimeH, StartTimeM, StartTimeS)
-		Dim TimeSpan As TimeSpan
+		Dim ChimeLength As TimeSpan
 		' Chime durations by number; any number outside 1 to 7 gives zero, so the time is left as
 		' it is.
 		Select Case ChimeNo
 			Case 1
-				TimeSpan = New TimeSpan(0, 0, 24)
+				ChimeLength = New TimeSpan(0, 0, 24)
 
 			Case 2
-				TimeSpan = New TimeSpan(0, 0, 37)
+				ChimeLength = New TimeSpan(0, 0, 37)
 
 			Case 3
-				TimeSpan = New TimeSpan(0, 0, 41)
+				ChimeLength = New TimeSpan(0, 0, 41)
 
 			Case 4
-				TimeSpan = New TimeSpan(0, 0, 55)
+				ChimeLength = New TimeSpan(0, 0, 55)
 
 			Case 5
-				TimeSpan = New TimeSpan(0, 0, 40)
+				ChimeLength = New TimeSpan(0, 0, 40)
 
 			Case 6
-				TimeSpan = New TimeSpan(0, 0, 39)
+				ChimeLength = New TimeSpan(0, 0, 39)
 
 			Case 7
-				TimeSpan = New TimeSpan(0, 0, 74)
+				ChimeLength = New TimeSpan(0, 0, 74)
 
 			Case Else
-				TimeSpan = New TimeSpan(0, 0, 0)
+				ChimeLength = New TimeSpan(0, 0, 0)
 
 		End Select
 
 		If Check_Chime.CheckState = CheckState.Checked Then
-			If StartTime < TimeSpan Then
+			If StartTime < ChimeLength Then
 				' When the chime is longer than the entered time of day, 24 hours are added first
 				' so the start wraps to the previous day, e.g. 00:00:10 with chime 1 (24 s)
 				' becomes 23:59:46.
-				StartTime = StartTime.Add(New TimeSpan(24, 0, 0)).Subtract(TimeSpan)
+				StartTime = StartTime.Add(New TimeSpan(24, 0, 0)).Subtract(ChimeLength)
 			Else
-				StartTime = StartTime.Subtract(TimeSpan)
+				StartTime = StartTime.Subtract(ChimeLength)
 			End If
 		Else
 			' Unchecking adds the same duration back; Hours ignores whole days, so 23:59:46 plus
 			' 24 s shows as 00:00:10 again.
-			StartTime = StartTime.Add(TimeSpan)
+			StartTime = StartTime.Add(ChimeLength)
 		End If
 
 		nudHour.Value = StartTime.Hours

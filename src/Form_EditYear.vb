@@ -232,7 +232,7 @@ Next_M:
         Dim i As Integer
         ' Distinct is needed for the gap search. With {1,1,2}, the duplicate 1 would stop the scan
         ' at 2, which is already used.
-        Dim a = (From w As M_Data.WeekRecord In M_Data.T_WeekTable
+        Dim UsedSpecialNO = (From w As M_Data.WeekRecord In M_Data.T_WeekTable
                  Where w.CircuitNO = EditCircuitNO And
                        w.SpecialNO <> 0
                  Select w
@@ -242,7 +242,7 @@ Next_M:
         ' Finds the lowest unused number from 1 upward. For example, {1,2,4} gives 3, and 1 to 99
         ' all in use gives 100.
         i = 1
-        For Each w In a
+        For Each w In UsedSpecialNO
             If i <> w Then
                 Exit For
             Else

@@ -23,7 +23,7 @@ Partial Class Form_PrintSelect
     Public WithEvents Button_Print As System.Windows.Forms.Button
     Public WithEvents Button_Cancel As System.Windows.Forms.Button
     Public WithEvents Label1 As System.Windows.Forms.Label
-    Public WithEvents Label_Titile As System.Windows.Forms.Label
+    Public WithEvents Label_Title As System.Windows.Forms.Label
     '注意: 以下のプロシージャは Windows フォーム デザイナーで必要です。
     'Windows フォーム デザイナーを使用して変更できます。  
     'コード エディターを使って変更しないでください。
@@ -38,7 +38,7 @@ Partial Class Form_PrintSelect
         Me.Button_Print = New System.Windows.Forms.Button()
         Me.Button_Cancel = New System.Windows.Forms.Button()
         Me.Label1 = New System.Windows.Forms.Label()
-        Me.Label_Titile = New System.Windows.Forms.Label()
+        Me.Label_Title = New System.Windows.Forms.Label()
         Me.Panel1 = New System.Windows.Forms.Panel()
         Me.ReportViewer1 = New Microsoft.Reporting.WinForms.ReportViewer()
         CType(Me.RepBindingSource, System.ComponentModel.ISupportInitialize).BeginInit()
@@ -121,18 +121,18 @@ Partial Class Form_PrintSelect
         Me.Label1.TabIndex = 5
         Me.Label1.Text = "印刷年:"
         '
-        'Label_Titile
+        'Label_Title
         '
-        Me.Label_Titile.BackColor = System.Drawing.Color.FromArgb(CType(CType(128, Byte), Integer), CType(CType(128, Byte), Integer), CType(CType(255, Byte), Integer))
-        Me.Label_Titile.Cursor = System.Windows.Forms.Cursors.Default
-        Me.Label_Titile.Font = New System.Drawing.Font("ＭＳ Ｐゴシック", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.Label_Titile.ForeColor = System.Drawing.SystemColors.ControlText
-        Me.Label_Titile.Location = New System.Drawing.Point(16, 16)
-        Me.Label_Titile.Name = "Label_Titile"
-        Me.Label_Titile.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me.Label_Titile.Size = New System.Drawing.Size(153, 25)
-        Me.Label_Titile.TabIndex = 0
-        Me.Label_Titile.Text = "プログラム印刷"
+        Me.Label_Title.BackColor = System.Drawing.Color.FromArgb(CType(CType(128, Byte), Integer), CType(CType(128, Byte), Integer), CType(CType(255, Byte), Integer))
+        Me.Label_Title.Cursor = System.Windows.Forms.Cursors.Default
+        Me.Label_Title.Font = New System.Drawing.Font("ＭＳ Ｐゴシック", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.Label_Title.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.Label_Title.Location = New System.Drawing.Point(16, 16)
+        Me.Label_Title.Name = "Label_Title"
+        Me.Label_Title.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.Label_Title.Size = New System.Drawing.Size(153, 25)
+        Me.Label_Title.TabIndex = 0
+        Me.Label_Title.Text = "プログラム印刷"
         '
         'Panel1
         '
@@ -168,7 +168,7 @@ Partial Class Form_PrintSelect
         Me.Controls.Add(Me.Button_Print)
         Me.Controls.Add(Me.Button_Cancel)
         Me.Controls.Add(Me.Label1)
-        Me.Controls.Add(Me.Label_Titile)
+        Me.Controls.Add(Me.Label_Title)
         Me.Cursor = System.Windows.Forms.Cursors.Default
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedDialog
         Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)

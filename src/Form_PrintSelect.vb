@@ -142,7 +142,7 @@ L1:
 			Case MODE_PRINT.WeekP
 
 				Text = "週間プログラム印刷"
-				Label_Titile.Text = "週間プログラム印刷"
+				Label_Title.Text = "週間プログラム印刷"
 				ToolTip1.SetToolTip(Button_Print, "週間プログラムを印刷します。")
 
 				'年間印刷年選択コンボボックスを隠す
@@ -159,7 +159,7 @@ L1:
 			Case MODE_PRINT.SpecialP
 
 				Text = "特殊プログラム印刷"
-				Label_Titile.Text = "特殊プログラム印刷"
+				Label_Title.Text = "特殊プログラム印刷"
 				ToolTip1.SetToolTip(Button_Print, "特殊プログラムを印刷します。")
 
 				'年間印刷年選択コンボボックスを隠す
@@ -176,7 +176,7 @@ L1:
 			Case MODE_PRINT.YearP
 
 				Text = "年間プログラム印刷"
-				Label_Titile.Text = "年間プログラム印刷"
+				Label_Title.Text = "年間プログラム印刷"
 				ToolTip1.SetToolTip(Button_Print, "選択した年のプログラムを印刷します。")
 
 				'年間印刷年選択コンボボックスを表示

@@ -112,10 +112,10 @@ ERROR_EXIT:
                 ' Example: three records get IDs 1, 2 and 3 in sorted order, replacing any earlier
                 ' IDs. Grids ordered by ID follow this key only after this has run.
                 Dim iCount As Integer = 1
-                For Each ofrm As WeekRecord In T_WeekTable
-                    ofrm.ID = iCount
+                For Each r As WeekRecord In T_WeekTable
+                    r.ID = iCount
                     iCount += 1
-                Next ofrm
+                Next r
 
             Case "T_WeekT"
                 T_WeekTTable = (From w As T_WeekT
@@ -123,10 +123,10 @@ ERROR_EXIT:
                                 Order By w.CircuitNO, w.SpecialNO, w.YobiON, w.YobiOFF, w.TimeONH, w.TimeONM, w.TimeONS, w.TimeOFFH, w.TimeOFFM, w.Repeat, w.ChimeNO
                                 Select w).ToList
                 Dim iCount As Integer = 1
-                For Each ofrm As T_WeekT In T_WeekTTable
-                    ofrm.ID = iCount
+                For Each r As T_WeekT In T_WeekTTable
+                    r.ID = iCount
                     iCount += 1
-                Next ofrm
+                Next r
 
             Case "T_Year"
                 ' T_Year sorts by full date. T_YearE has no year and sorts by month and day only.
@@ -135,10 +135,10 @@ ERROR_EXIT:
                                Order By w.CircuitNO, w.Year, w.Month, w.Day
                                Select w).ToList
                 Dim iCount As Integer = 1
-                For Each ofrm As T_Year In T_YearTable
-                    ofrm.ID = iCount
+                For Each r As T_Year In T_YearTable
+                    r.ID = iCount
                     iCount += 1
-                Next ofrm
+                Next r
 
             Case "T_YearE"
                 T_YearETable = (From w As T_YearE
@@ -147,10 +147,10 @@ ERROR_EXIT:
                                 Select w).ToList
 
                 Dim iCount As Integer = 1
-                For Each ofrm As T_YearE In T_YearETable
-                    ofrm.ID = iCount
+                For Each r As T_YearE In T_YearETable
+                    r.ID = iCount
                     iCount += 1
-                Next ofrm
+                Next r
         End Select
 
 EXIT_HERE:
