@@ -20,7 +20,7 @@ Friend Class Form_DeleteYear
 		End If
 		If Me.Option_Delete_All.Checked = True Then
 			'全削除の場合
-            If MsgBox("回路" & EditCircuitNO & " のデータをすべて消去してもよろしいですか？", CType(MsgBoxStyle.Question + MsgBoxStyle.YesNo, MsgBoxStyle), "年間プログラムの削除") = MsgBoxResult.Yes Then
+            If MsgBox("回路" & EditCircuitNO & " のデータをすべて消去してもよろしいですか？", MsgBoxStyle.Question + MsgBoxStyle.YesNo, "年間プログラムの削除") = MsgBoxResult.Yes Then
                 '  消去
                 Dim yda As M_Data.T_YearE() = M_Data.T_YearETable.Where(Function(w) w.CircuitNO = M_Definition.EditCircuitNO).Select(Function(w) w).ToArray()
                 ' The query is copied into an array first, so removing rows never changes the
@@ -56,7 +56,7 @@ Friend Class Form_DeleteYear
 			' shown as it stands.
 			If Me.Combo_Year.Text <> "毎年" Then str = str & "20"
 			str = str & Me.Combo_Year.Text & " のデータを"
-            If MsgBox(str & "すべて消去してもよろしいですか？", CType(MsgBoxStyle.Question + MsgBoxStyle.YesNo, MsgBoxStyle), "年間プログラムの削除") = MsgBoxResult.Yes Then
+            If MsgBox(str & "すべて消去してもよろしいですか？", MsgBoxStyle.Question + MsgBoxStyle.YesNo, "年間プログラムの削除") = MsgBoxResult.Yes Then
                 '  消去
                 If Me.Combo_Year.Text = "毎年" Then
                     Dim yda As M_Data.T_YearE() = M_Data.T_YearETable.Where(Function(w) w.CircuitNO = M_Definition.EditCircuitNO).Select(Function(w) w).ToArray()

@@ -187,7 +187,7 @@ L1:
                     ' 編集する起動時刻をセット　分
                     EditTimeONM = CShort(Mid(.Cells("開始時刻").Value, 4, 2))
                     ' 編集する起動時刻をセット　秒
-                    EditTimeONS = CShort(0)
+                    EditTimeONS = 0
                     ' 編集するOFF時刻をセット　時
                     EditTimeOFFH = 0
                     ' 編集するOFF時刻をセット　分
