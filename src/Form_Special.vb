@@ -390,7 +390,7 @@ L1:
                 Button_Copy.Enabled = False
         End Select
         ' The pulse time is shown as a whole number of seconds.
-        Label_Pulse.Text = CInt(CircuitMode(CInt(EditCircuitNO)).Time) & "秒"
+        Label_Pulse.Text = CircuitMode(EditCircuitNO).Time & "秒"
 
         'データを表示
         RefreshFormSpecialData(EditCircuitNO, CInt(Label_Special.Text))
