@@ -69,7 +69,7 @@ DB_err:
 		Else
 			Text_Function(Index).Enabled = True
 			' The minus label is shown only for index 2, the chime type.
-			If Combo_Function(Index).SelectedIndex = 2 Then
+			If Combo_Function(Index).SelectedIndex = enumMode.Chime Then
 				Label_Minus(Index).Visible = True
 			Else
 				Label_Minus(Index).Visible = False
@@ -90,16 +90,16 @@ DB_err:
         Combo_Enable(index)
         If Combo_Function(index).SelectedIndex > 0 Then
             Select Case Combo_Function(index).SelectedIndex
-                Case 1 '報時
+                Case enumMode.Hozi '報時
                     ToolTip1.SetToolTip(Me.Combo_Function(index), "報時プログラム･･･指定時刻に１分以内の出力をします。")
                     ToolTip1.SetToolTip(Me.Text_Function(index), "1～59秒の範囲で出力時間を入力します。")
-                Case 2 'チャイム
+                Case enumMode.Chime 'チャイム
                     ToolTip1.SetToolTip(Me.Combo_Function(index), "チャイムプログラム･･･指定時刻に内蔵チャイムを鳴らします。")
                     ToolTip1.SetToolTip(Me.Text_Function(index), "1～59秒の範囲でチャイム起動時間を入力します。")
-                Case 3 'タイマ
+                Case enumMode.Timer 'タイマ
                     ToolTip1.SetToolTip(Me.Combo_Function(index), "タイマプログラム･･･１分以上の期間の出力をします。")
                     ToolTip1.SetToolTip(Me.Text_Function(index), "0～59秒の範囲で設定期間の終了時刻の秒を入力します。")
-                Case 4 '繰返し
+                Case enumMode.Repeat '繰返し
                     ToolTip1.SetToolTip(Me.Combo_Function(index), "繰返しプログラム･･･ある一定の期間、１分以内の出力を指定した間隔で繰返します。")
                     ToolTip1.SetToolTip(Me.Text_Function(index), "1～59秒の範囲で出力時間を入力します。")
 
@@ -297,12 +297,12 @@ DB_err:
 	''' </summary>
 	Private Function Check_Text_Function(Index As Short) As Object
 		Select Case Combo_Function(Index).SelectedIndex
-			Case 1, 2, 4
+			Case enumMode.Hozi, enumMode.Chime, enumMode.Repeat
 				If Text_Function(Index).Value <= 0 Or Text_Function(Index).Value > 59 Then
 					MsgBox("1～59の値を設定してください。", MsgBoxStyle.Exclamation, "初期設定")
 					Return True
 				End If
-			Case 3
+			Case enumMode.Timer
 				If Text_Function(Index).Value < 0 Or Text_Function(Index).Value > 59 Then
 					MsgBox("0～59の値を設定してください。", MsgBoxStyle.Exclamation, "初期設定")
 					Return True
